@@ -1,0 +1,6 @@
+Partial Class ds_igmCheckList
+Partial Class dtCargoDetailsDataTable
+
+End Class
+
+End Class
