@@ -977,7 +977,7 @@ Module MTFunctions
                         If strCompanyName = "" Then strCompanyName = "Company Name NA"
 
                         Dim VFDate As Date
-                        VFDate = ChkDate(.Item("vf_date"))
+                        VFDate = ClsData.ChkDate(.Item("vf_date"))
 
                         strMainFoldername = "D:\Ready for Upload\Ready For Upload"
                         strDirname = strMainFoldername & "\" & VFDate.Month.ToString.PadLeft(2, "0"c) & VFDate.Day.ToString.PadLeft(2, "0"c) & Right(VFDate.Year.ToString, 2) & "\" & strCompanyName & "\" & strClientName
