@@ -250,7 +250,7 @@ Public Class frmLogin
             lfrmstatus.Show("Retrieving Details from the Server...")
 
             If PbisClient = True Then
-                ResultData = empireServer.GetLoginchk(username.Trim, password, stationname)
+                ResultData = empireServer.GetLoginchk(username.Trim, password, stationname, Logmode, 103, 100)
             Else
 
                 ResultData = empireServer.GetLogin(username, password, stationname, Logmode, 103, 100, 220729)
