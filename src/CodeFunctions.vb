@@ -1158,7 +1158,7 @@ Module CodeFunctions
         Dim workSheet As Microsoft.Office.Interop.Excel.Worksheet = CType(workBook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
 
 
-        For row As Integer = 0 To DataGridView1.RowCount - 2
+        For row As Integer = 0 To DataGridView1.RowCount - If(DataGridView1.AllowUserToAddRows, 2, 1)
             For col As Integer = 0 To DataGridView1.ColumnCount - 1
                 For i As Integer = 1 To DataGridView1.Columns.Count
                     workSheet.Cells(1, i) = DataGridView1.Columns(i - 1).HeaderText

@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Text.RegularExpressions
-Imports DranoRix.MTMAN.MTFunctions
-Imports DranoRix.MTMAN.MTListFunctions
+Imports DranoRix.MTMAN
 
 ''' <summary>
 ''' The cargo (B/L) lines of one IGM: the IGM selected in the IGM master (PbUserData.SelIGMID) or
@@ -45,6 +44,7 @@ Public Class frmcargoDetails
             UpdatePortListAutoComplete(txtPortDest, emConstants.PortListIndia)
             UpdatePortListAutoComplete(txtPortDischarge, emConstants.PortListIndia)
 
+            lblMode.Text = SelMode
             UpdateIGMList()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error: DranoRix® 2.21")
@@ -75,9 +75,16 @@ Public Class frmcargoDetails
         LoadCargo()
     End Sub
 
+    ''' <summary>
+    ''' Reloads the lines of the IGM and keeps the line being modified chosen.
+    ''' </summary>
     Private Sub LoadCargo()
         Try
-            dgvCargo.DataSource = GetCargoDetails(GetCboSelID(cboIGM))
+            Dim LastID As Integer = SelCargoLineID
+            dgvCargo.DataSource = GetIgmTable("SELECT * FROM CargoDetails WHERE IgmID = @IgmID ORDER BY [LineNo], SubLineNo", GetCboSelID(cboIGM))
+            For Each r As DataGridViewRow In dgvCargo.Rows
+                If chkNull0(r.Cells("CargoLineID").Value) = LastID Then dgvCargo.CurrentCell = r.Cells("LineNo")
+            Next
             ShowLine()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error: DranoRix® 2.21")
@@ -133,12 +140,12 @@ Public Class frmcargoDetails
         txtPortDischarge.Text = chkNull(row("PortDischarge"))
 
         ' The party combos fill name and address from the customer; the line keeps its own.
-        SetSelIDCboListItem(cboImporter, chkNull0(row("ImporterCode")))
+        If cboImporter.Items.Count > 0 Then SetSelIDCboListItem(cboImporter, chkNull0(row("ImporterCode")))
         txtImporterName.Text = chkNull(row("ImporterName"))
         txtImpAddress1.Text = chkNull(row("ImpAddress1"))
         txtImpAddress2.Text = chkNull(row("ImpAddress2"))
         txtImpAddress3.Text = chkNull(row("ImpAddress3"))
-        SetSelIDCboListItem(cboNOPY, chkNull0(row("NOPYCode")))
+        If cboNOPY.Items.Count > 0 Then SetSelIDCboListItem(cboNOPY, chkNull0(row("NOPYCode")))
         txtNameOfParty.Text = chkNull(row("NameOfParty"))
         txtPartyAddress1.Text = chkNull(row("PartyAddress1"))
         txtPartyAddress2.Text = chkNull(row("PartyAddress2"))
@@ -230,7 +237,7 @@ Public Class frmcargoDetails
                     IsValidRegEx(txtGrossWeight, ValidRegEx.RegWeight, "Weight") AndAlso
                     IsValidRegEx(txtGrossVolume, ValidRegEx.RegWeight, "Weight")) Then Exit Sub
 
-            Dim dtIGM As DataTable = GetFORM3Details(GetCboSelID(cboIGM))
+            Dim dtIGM As DataTable = GetIgmTable("SELECT * FROM IgmMaster WHERE IgmID = @IgmID", GetCboSelID(cboIGM))
             If dtIGM.Rows.Count = 0 Then
                 MsgBox("Select an IGM first.", MsgBoxStyle.Exclamation, "Info: DranoRix® 2.21")
                 Exit Sub

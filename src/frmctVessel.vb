@@ -589,7 +589,7 @@ Public Class frmctVessel
         scolid.DataPropertyName = "ct_VslID"
         scolid.Name = scolid.DataPropertyName
         ' The ID column is kept but shrunk, because it is still bound for lookups by name.
-        scolid.Width = 0
+        scolid.Width = scolid.MinimumWidth
         scolid.ReadOnly = True
 
         Dim scolSMSearch As New DataGridViewTextBoxColumn()
@@ -1003,7 +1003,7 @@ Public Class frmctVessel
     End Sub
 
     Private Sub QuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuitToolStripMenuItem.Click
-        DisposeApp(Me)
+        Logout()
 
     End Sub
     Private Sub cmdD2Minus_Click(sender As Object, e As EventArgs) Handles DateToolStripMenuItem1.Click, cmdD2Minus.Click

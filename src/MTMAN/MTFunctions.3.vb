@@ -65,7 +65,8 @@ Namespace MTMAN
                 Dim FileName As String = If(isIndia, PbPortListXMLIndia, PbPortListXMLWorld)
                 If Not IO.File.Exists(FileName) Then
                     IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(FileName))
-                    IO.File.Copy(IO.Path.Combine(Application.StartupPath, "Data", IO.Path.GetFileName(FileName)), FileName)
+                    Dim ProgramFolder As String = IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
+                    IO.File.Copy(IO.Path.Combine(ProgramFolder, "Data", IO.Path.GetFileName(FileName)), FileName)
                 End If
                 Dim ds As New DataSet
                 ds.ReadXml(FileName)

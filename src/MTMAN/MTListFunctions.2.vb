@@ -269,47 +269,47 @@ Partial Module MTListFunctions
         vffktextcolumnFileID.DataPropertyName = "df_id"
         ' Bound so each row's df_id can be read from its cells; the zero width asks for no display
         ' room.
-        vffktextcolumnFileID.Width = 0
+        vffktextcolumnFileID.Width = vffktextcolumnFileID.MinimumWidth
 
         Dim vffktextcolumnphyid As New DataGridViewTextBoxColumn()
         vffktextcolumnphyid.HeaderText = "phy_id"
         vffktextcolumnphyid.DataPropertyName = "phy_id"
-        vffktextcolumnphyid.Width = 0
+        vffktextcolumnphyid.Width = vffktextcolumnphyid.MinimumWidth
 
         Dim vffktextcolumnhsid As New DataGridViewTextBoxColumn()
         vffktextcolumnhsid.HeaderText = "hs_id"
         vffktextcolumnhsid.DataPropertyName = "hs_id"
-        vffktextcolumnhsid.Width = 0
+        vffktextcolumnhsid.Width = vffktextcolumnhsid.MinimumWidth
 
         Dim vffktextcolumnmtuserid As New DataGridViewTextBoxColumn()
         vffktextcolumnmtuserid.HeaderText = "mtuser_id"
         vffktextcolumnmtuserid.DataPropertyName = "mtuser_id"
-        vffktextcolumnmtuserid.Width = 0
+        vffktextcolumnmtuserid.Width = vffktextcolumnmtuserid.MinimumWidth
 
         Dim vffktextcolumnallotmt As New DataGridViewTextBoxColumn()
         vffktextcolumnallotmt.HeaderText = "df_allotid"
         vffktextcolumnallotmt.DataPropertyName = "df_allotid"
-        vffktextcolumnallotmt.Width = 0
+        vffktextcolumnallotmt.Width = vffktextcolumnallotmt.MinimumWidth
 
         Dim vffktextcolumnallotqa As New DataGridViewTextBoxColumn()
         vffktextcolumnallotqa.HeaderText = "df_allotQA"
         vffktextcolumnallotqa.DataPropertyName = "df_allotQA"
-        vffktextcolumnallotqa.Width = 0
+        vffktextcolumnallotqa.Width = vffktextcolumnallotqa.MinimumWidth
 
         Dim vffktextcolumnallotqa2 As New DataGridViewTextBoxColumn()
         vffktextcolumnallotqa2.HeaderText = "df_allotQA2"
         vffktextcolumnallotqa2.DataPropertyName = "df_allotQA2"
-        vffktextcolumnallotqa2.Width = 0
+        vffktextcolumnallotqa2.Width = vffktextcolumnallotqa2.MinimumWidth
 
         Dim vffktextcolumnallotqa3 As New DataGridViewTextBoxColumn()
         vffktextcolumnallotqa3.HeaderText = "df_allotQA3"
         vffktextcolumnallotqa3.DataPropertyName = "df_allotQA3"
-        vffktextcolumnallotqa3.Width = 0
+        vffktextcolumnallotqa3.Width = vffktextcolumnallotqa3.MinimumWidth
 
         Dim vFFKtextcolumnbranchid As New DataGridViewTextBoxColumn()
         vFFKtextcolumnbranchid.HeaderText = "br_id"
         vFFKtextcolumnbranchid.DataPropertyName = "br_id"
-        vFFKtextcolumnbranchid.Width = 0
+        vFFKtextcolumnbranchid.Width = vFFKtextcolumnbranchid.MinimumWidth
 
         With grdproducts
             ' Clearing first lets this run again on the same grid without doubling the columns.
@@ -476,7 +476,7 @@ Partial Module MTListFunctions
         grdtextcolumnRowID.HeaderText = "ID"
         grdtextcolumnRowID.DataPropertyName = "ctid"
         grdtextcolumnRowID.Name = grdtextcolumnRowID.DataPropertyName
-        grdtextcolumnRowID.Width = 0
+        grdtextcolumnRowID.Width = grdtextcolumnRowID.MinimumWidth
 
         Dim vFFKtextcolumnAddress1 As New DataGridViewTextBoxColumn()
         vFFKtextcolumnAddress1.HeaderText = "Address1"
@@ -647,7 +647,7 @@ Partial Module MTListFunctions
         grdtextcolumnRowID.HeaderText = "ID"
         grdtextcolumnRowID.DataPropertyName = "clid"
         grdtextcolumnRowID.Name = grdtextcolumnRowID.DataPropertyName
-        grdtextcolumnRowID.Width = 0
+        grdtextcolumnRowID.Width = grdtextcolumnRowID.MinimumWidth
 
         ' Binds clCodeType; it shows after Code Desc because of the AddRange order.
         Dim vFFKtextcolumnemail As New DataGridViewTextBoxColumn()

@@ -129,9 +129,9 @@ Partial Module MTListFunctions
         With col1
             .HeaderText = "ID"
             .DataPropertyName = "igmID"
-            ' A width of 0 does not set Visible to False. The column stays in the grid, and its
+            ' The minimum width does not set Visible to False. The column stays in the grid, and its
             ' value can still be read by Name.
-            .Width = 0
+            .Width = .MinimumWidth
             ' Each column's Name equals its field name, so cells can be looked up by field, as in
             ' Cells("igmID").
             .Name = .DataPropertyName
@@ -142,7 +142,7 @@ Partial Module MTListFunctions
             .HeaderText = "AgentPortID"
             .DataPropertyName = "AgentPortID"
             .Name = .DataPropertyName
-            .Width = 0
+            .Width = .MinimumWidth
         End With
         'Agent Port Name
         col3 = New DataGridViewTextBoxColumn
@@ -310,14 +310,14 @@ Partial Module MTListFunctions
             .DataPropertyName = "intMultiVoyage"
             ' This field is kept in the grid at zero width, like igmID, AgentPortID, VesselType
             ' and intigm_Ready.
-            .Width = 0
+            .Width = .MinimumWidth
             .Name = .DataPropertyName
         End With
         col20 = New DataGridViewTextBoxColumn
         With col20
             .HeaderText = "igm_Ready"
             .DataPropertyName = "intigm_Ready"
-            .Width = 0
+            .Width = .MinimumWidth
             .Name = .DataPropertyName
         End With
         col21 = New DataGridViewTextBoxColumn
@@ -325,7 +325,7 @@ Partial Module MTListFunctions
             .HeaderText = "VesselType"
             .DataPropertyName = "VesselType"
             .Name = .DataPropertyName
-            .Width = 0
+            .Width = .MinimumWidth
         End With
         col23 = New DataGridViewTextBoxColumn
         With col23

@@ -105,7 +105,7 @@ Partial Module MTListFunctions
     dgcDpBankCode.DataPropertyName = "CargoLineID"
     ' Visible is left True, so the column stays in Columns and bound, and its value can still be
     ' read from the selected row; only the width is set to 0.
-    dgcDpBankCode.Width = 0
+    dgcDpBankCode.Width = dgcDpBankCode.MinimumWidth
     ' Every column's Name equals its DataPropertyName, so other code can find cells by field name.
     ' Several headers repeat (Address1 to Address3 for both importer and notify party), so look
     ' columns up by Name, not HeaderText.
@@ -114,7 +114,7 @@ Partial Module MTListFunctions
     Dim dgcDpAlpha As New DataGridViewTextBoxColumn
     dgcDpAlpha.HeaderText = "IGMID"
     dgcDpAlpha.DataPropertyName = "igmID"
-    dgcDpAlpha.Width = 0
+    dgcDpAlpha.Width = dgcDpAlpha.MinimumWidth
     dgcDpAlpha.Name = dgcDpAlpha.DataPropertyName
 
     Dim dgcDpBankName As New DataGridViewTextBoxColumn
@@ -400,14 +400,14 @@ Partial Module MTListFunctions
     dgcLIMPCODE.Name = dgcLIMPCODE.DataPropertyName
     ' Like the two ID columns, the importer and notify party codes get width 0 but stay bound next
     ' to their name columns.
-    dgcLIMPCODE.Width = 0
+    dgcLIMPCODE.Width = dgcLIMPCODE.MinimumWidth
 
 
     Dim dgcLNOPYCODE As New DataGridViewTextBoxColumn
     dgcLNOPYCODE.HeaderText = "NOPY Code"
     dgcLNOPYCODE.DataPropertyName = "NOPYCode"
     dgcLNOPYCODE.Name = dgcLNOPYCODE.DataPropertyName
-    dgcLNOPYCODE.Width = 0
+    dgcLNOPYCODE.Width = dgcLNOPYCODE.MinimumWidth
 
     ' Only the clear and add are guarded. An exception from the style and column setup above goes
     ' to the caller. An exception here shows a message box and then falls through to Return False.

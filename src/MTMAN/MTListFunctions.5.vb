@@ -99,7 +99,7 @@ Partial Module MTListFunctions
         ' Each Name equals its DataPropertyName, so code can read a cell by field name, for
         ' example Cells("IMOCODE").
         IDCol.Name = IDCol.DataPropertyName
-        IDCol.Width = 0
+        IDCol.Width = IDCol.MinimumWidth
         Dim vesselIMOcode As New DataGridViewTextBoxColumn
         vesselIMOcode.HeaderText = "Vessel IMO Code"
         vesselIMOcode.DataPropertyName = "IMOCODE"
@@ -144,13 +144,13 @@ Partial Module MTListFunctions
         vesselownername.Name = vesselownername.DataPropertyName
         ' Owner name and owner e-mail also get width 0 and are placed last in AddRange, after Last
         ' Update.
-        vesselownername.Width = 0
+        vesselownername.Width = vesselownername.MinimumWidth
 
         Dim vesselownerEmail As New DataGridViewTextBoxColumn
         vesselownerEmail.HeaderText = "Owner MailID"
         vesselownerEmail.DataPropertyName = "VesselOwneremailid"
         vesselownerEmail.Name = vesselownerEmail.DataPropertyName
-        vesselownerEmail.Width = 0
+        vesselownerEmail.Width = vesselownerEmail.MinimumWidth
         Dim Mobile As New DataGridViewTextBoxColumn
         Mobile.HeaderText = "Mobile"
         Mobile.DataPropertyName = "VesselMobile"
@@ -399,7 +399,7 @@ Partial Module MTListFunctions
             Dim plid As New DataGridViewTextBoxColumn
             plid.HeaderText = "ID"
             plid.DataPropertyName = "pl_id"
-            plid.Width = 0
+            plid.Width = plid.MinimumWidth
             With grdproducts
                 .Columns.Clear()
                 ' These columns have no Name, so they can only be reached by index. pl_id is last,

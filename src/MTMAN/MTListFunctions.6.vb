@@ -140,19 +140,19 @@ Partial Friend Module MTListFunctions
                 dgFPID.Name = dgFPID.DataPropertyName
                 ' The key column is asked for at zero width rather than dropped, so FP_ID still
                 ' binds into every row and can be read by its Name.
-                dgFPID.Width = 0
+                dgFPID.Width = dgFPID.MinimumWidth
 
                 Dim dgPID As New DataGridViewTextBoxColumn()
                 dgPID.HeaderText = "PHYID"
                 dgPID.DataPropertyName = "phy_ID"
                 dgPID.Name = dgPID.DataPropertyName
-                dgPID.Width = 0
+                dgPID.Width = dgPID.MinimumWidth
 
                 Dim dgUID As New DataGridViewTextBoxColumn()
                 dgUID.HeaderText = "USERID"
                 dgUID.DataPropertyName = "mtuser_ID"
                 dgUID.Name = dgUID.DataPropertyName
-                dgUID.Width = 0
+                dgUID.Width = dgUID.MinimumWidth
 
                 Dim dgMTPri As New DataGridViewTextBoxColumn()
                 dgMTPri.HeaderText = "MT Pri.."

@@ -126,7 +126,7 @@ Partial Module MTListFunctions
         dfid.HeaderText = "ID"
         dfid.Name = "df_id"
         dfid.DataPropertyName = "df_id"
-        dfid.Width = 0
+        dfid.Width = dfid.MinimumWidth
         dfid.Visible = False
 
         With grdproducts

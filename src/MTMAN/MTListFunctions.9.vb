@@ -183,7 +183,7 @@ Partial Module MTListFunctions
             ' though the column is sized to be hidden.
             .HeaderText = "login_id"
             .DataPropertyName = "login_id"
-            .Width = 0
+            .Width = .MinimumWidth
         End With
 
         With grdproducts

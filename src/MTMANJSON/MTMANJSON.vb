@@ -319,7 +319,7 @@ Friend Class StringLengthMinMaxValue_3_010
     Public Shared ReadOnly Singleton As StringLengthMinMaxValue_3_010
 
     Public Overrides Function CanConvert(t As Type) As Boolean
-        Return t Is GetType(String) OrElse t Is GetType(String)
+        Return t Is GetType(String) OrElse t Is GetType(Double?)
     End Function
 
     Public Overrides Function ReadJson(reader As JsonReader, t As Type, existingValue As Object, serializer As JsonSerializer) As Object
@@ -327,6 +327,7 @@ Friend Class StringLengthMinMaxValue_3_010
         If reader.TokenType = JsonToken.Null Then Return Nothing
         Dim value = serializer.Deserialize(Of [String])(reader)
         If value.Length >= 3 AndAlso value.Length <= 10 Then
+            If t IsNot GetType(String) Then Return CDbl(value)
             Return value
         End If
         Throw New Exception("Cannot unmarshal type String Length 3 and 10 ")

@@ -108,6 +108,7 @@ Module Program
             w.WriteEndElement()
         End Using
         ctx.Response.StatusCode = status
+        ctx.Response.KeepAlive = False
         ctx.Response.ContentType = "text/xml; charset=utf-8"
         ctx.Response.ContentLength64 = ms.Length
         ctx.Response.OutputStream.Write(ms.ToArray(), 0, CInt(ms.Length))

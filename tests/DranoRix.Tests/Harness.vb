@@ -17,6 +17,8 @@ Public Module Ui
 
     Public Sub Run(ByVal body As Action)
         If UiThread Is Nothing Then
+            ' As the program's App.config does: Mono keeps finished SOAP connections counted.
+            Net.ServicePointManager.DefaultConnectionLimit = 64
             UiThread = New Thread(AddressOf RunLoop)
             UiThread.SetApartmentState(ApartmentState.STA)
             UiThread.IsBackground = True

@@ -1,7 +1,27 @@
+Imports System.IO
+
 ''' <summary>
-''' The start and the sign-in window (J1, J2).
+''' The start, signing in and out through the sign-in window (J1–J4, J6).
 ''' </summary>
 Public Class LoginTests
+
+    ''' <summary>Fills the sign-in window as a user does and presses Log In.</summary>
+    Private Function SignIn(ByVal user As String, ByVal password As String, Optional ByVal admin As Boolean = True) As frmLogin
+        PbisClient = False
+        PbIsRemote = False
+        Dim login As New frmLogin
+        login.Show()
+        login.ChkAdmin.Checked = admin
+        login.txtLoginName.Text = user
+        login.txtPassword.Text = password
+        login.cmdLogin.PerformClick()
+        Ui.Pump()
+        Return login
+    End Function
+
+    Private Function LoggedOut(ByVal LoginID As Integer) As Boolean
+        Return Not IsDBNull(Db.Scalar("SELECT logouttime FROM mtloginlog WHERE loginid = @p0", LoginID))
+    End Function
 
     <Fact>
     Public Sub StartShowsTheSignInWindow()
@@ -18,14 +38,101 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Public Sub EmptyFieldIsRefusedBeforeAnyCall()
+    Public Sub AgentSignsInToTheWorkspaceAndTheNameIsRemembered()
         Ui.Run(Sub()
-                   Dim login As New frmLogin
-                   login.Show()
+                   Dim login = SignIn("agent1", "agent123")
+                   Assert.Equal("Login Accepted.", login.lblFailure.Text)
+                   Assert.NotNull(Ui.OpenForm(Of frmMain)())
+                   Assert.False(login.Visible)
+                   Assert.Equal("agent1", PbUserData.UserName)
+                   Assert.Equal(1, Db.Scalar("SELECT count(*) FROM mtloginlog WHERE loginid = @p0 AND logouttime IS NULL", PbUserData.LoginID))
+
+                   Dim nextStart As New frmLogin
+                   nextStart.Show()
+                   Assert.Equal("agent1", nextStart.txtLoginName.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EachRoleGetsItsWindow()
+        Ui.Run(Sub()
+                   SignIn("charter1", "charter123")
+                   Assert.NotNull(Ui.OpenForm(Of frmctVessel)())
+                   Assert.Null(Ui.OpenForm(Of frmMain)())
+                   Ui.CloseAll()
+
+                   SignIn("client1", "client123", admin:=False)
+                   Assert.True(PbisClient)
+                   Assert.NotNull(Ui.OpenForm(Of frmMain)())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordOrEmptyFieldIsRefused()
+        Ui.Run(Sub()
+                   Dim login = SignIn("agent1", "wrong")
+                   Assert.Equal("Login Failed.", login.lblFailure.Text)
+                   Assert.True(login.Visible)
+                   Assert.Null(Ui.OpenForm(Of frmMain)())
+
                    login.txtLoginName.Text = "agent1"
                    login.txtPassword.Text = "   "
                    login.cmdLogin.PerformClick()
                    Assert.Equal("Empty User Name and/or Password.", login.lblFailure.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AlternateServerTakesTheNextSignIn()
+        Ui.Run(Sub()
+                   Dim login As New frmLogin
+                   login.Show()
+                   Dim said = Ui.Messages(Sub() login.UseAlternateServerToolStripMenuItem.PerformClick())
+                   Try
+                       Assert.Equal({"Alternate Server Selected!"}, said)
+                       SignIn("charter1", "charter123")
+                       Assert.NotNull(Ui.OpenForm(Of frmctVessel)())
+                       Dim log = File.ReadAllLines(Path.Combine(If(Environment.GetEnvironmentVariable("DRX_RUN"), "/tmp/dranorix"), "PrivaNoService.log"))
+                       Assert.Equal("/PrivaNoService2.asmx GetLogin charter1", log.Last())
+                   Finally
+                       PbAlternateServer = False
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RequestLogoutEndsTheRemoteSessionOnly()
+        Ui.Run(Sub()
+                   Dim login As New frmLogin
+                   login.Show()
+                   login.txtLoginName.Text = "remote1"
+                   login.txtPassword.Text = "remote123"
+                   PbIsRemote = False
+                   Assert.Equal({"Logout Request Only Available for Remote users!"},
+                                Ui.Messages(Sub() login.RequestLogoutToolStripMenuItem.PerformClick()))
+
+                   Assert.True(GetLogInfoFromWeb("remote1", "remote123", 100))
+                   Assert.True(PbIsRemote)
+                   Dim said = Ui.Messages(Sub() login.RequestLogoutToolStripMenuItem.PerformClick())
+                   Assert.Equal({"Successfully Logged Out"}, said)
+                   Assert.True(LoggedOut(PbUserData.LoginID))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAWorkspaceSignsOut()
+        Ui.Run(Sub()
+                   Dim login = SignIn("agent1", "agent123")
+                   Dim main = Ui.OpenForm(Of frmMain)()
+                   main.LogoutToolStripMenuItem.PerformClick()
+                   Ui.Pump()
+                   Assert.True(LoggedOut(PbUserData.LoginID))
+                   Assert.True(Application.OpenForms.OfType(Of frmLogin).Any(Function(f) f IsNot login AndAlso f.Visible))
+
+                   SignIn("charter1", "charter123")
+                   Ui.OpenForm(Of frmctVessel)().QuitToolStripMenuItem.PerformClick()
+                   Ui.Pump()
+                   Assert.True(LoggedOut(PbUserData.LoginID))
                End Sub)
     End Sub
 End Class
