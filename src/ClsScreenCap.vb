@@ -11,7 +11,9 @@ Public Class ClsScreenCap
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.CopyFromScreen(Bounds.Location, Point.Empty, Bounds.Size)
             End Using
-            bmp.Save(FileName, Format)
+            Using fs As New IO.FileStream(FileName, IO.FileMode.Create)
+                bmp.Save(fs, Format)
+            End Using
         End Using
     End Sub
 End Class

@@ -19,6 +19,8 @@ Public Module Ui
         If UiThread Is Nothing Then
             ' As the program's App.config does: Mono keeps finished SOAP connections counted.
             Net.ServicePointManager.DefaultConnectionLimit = 64
+            ' As the program's start does (My/Application.Designer.vb).
+            WindowsFormsSynchronizationContext.AutoInstall = False
             UiThread = New Thread(AddressOf RunLoop)
             UiThread.SetApartmentState(ApartmentState.STA)
             UiThread.IsBackground = True
