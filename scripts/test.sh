@@ -7,9 +7,10 @@ export DRX_RUN=${DRX_RUN:-/tmp/dranorix} MONO_IOMAP=all
 dotnet build -nologo -v q "$ROOT/tests/DranoRix.Tests/DranoRix.Tests.vbproj"
 bash "$ROOT/scripts/services.sh" start --reset
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  n=77; while [ -e /tmp/.X$n-lock ]; do n=$((n + 1)); done
+  Xvfb :$n -screen 0 1280x1024x24 >/dev/null 2>&1 &
   XVFB=$!; trap 'kill $XVFB 2>/dev/null || true' EXIT
-  export DISPLAY=:77; sleep 1
+  export DISPLAY=:$n; sleep 1
 fi
 RUNNER=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 cd "$ROOT/tests/DranoRix.Tests/bin/Debug/net48"

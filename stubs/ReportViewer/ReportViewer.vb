@@ -164,7 +164,7 @@ Namespace Microsoft.Reporting.WinForms
                     grid.Rows.Add(cells)
                 Next
             End If
-            grid.Height = grid.ColumnHeadersHeight + grid.Rows.Count * grid.RowTemplate.Height + 4
+            grid.Height = grid.ColumnHeadersHeight + grid.Rows.Count * grid.RowTemplate.Height + SystemInformation.HorizontalScrollBarHeight + 4
             Return grid
         End Function
     End Class
