@@ -15,22 +15,27 @@ start_stub() { # name port
   dotnet build -nologo -v q "$ROOT/stubs/$name/$name.vbproj" >"$DRX_RUN/$name.build.log" 2>&1 ||
     { cat "$DRX_RUN/$name.build.log"; exit 1; }
   nohup dotnet "$ROOT/stubs/$name/bin/Debug/net10.0/$name.dll" >"$DRX_RUN/$name.log" 2>&1 &
-  echo $! >"$DRX_RUN/$name.pid"
   for _ in $(seq 1 60); do up "$port" && return; sleep 0.5; done
   echo "$name did not start:"; cat "$DRX_RUN/$name.log"; exit 1
 }
 
+# A reset drops the database under the stand-ins' open PostgreSQL connections: they start afresh.
+stop_stubs() {
+  for name in SqlServer PrivaNoService; do
+    pkill -f "stubs/$name/bin/Debug/net10.0/$name.dll" || true
+  done
+  for _ in $(seq 1 20); do up 1433 || up 8731 || return 0; sleep 0.5; done
+}
+
 case "${1:-start}" in
   start)
+    [ "${2:-}" = --reset ] && stop_stubs
     bash "$ROOT/scripts/db.sh" ${2:-}
     start_stub SqlServer 1433
     start_stub PrivaNoService 8731
     echo "services up (PostgreSQL 55432, SQL Server stand-in 1433, sign-in service 8731)";;
   stop)
-    for name in SqlServer PrivaNoService; do
-      [ -f "$DRX_RUN/$name.pid" ] && kill "$(cat "$DRX_RUN/$name.pid")" 2>/dev/null || true
-      rm -f "$DRX_RUN/$name.pid"
-    done
+    stop_stubs
     bash "$ROOT/scripts/db.sh" stop;;
   status)
     for p in 55432 1433 8731; do up $p && echo "$p up" || echo "$p down"; done;;
