@@ -7,6 +7,13 @@ Imports DranoRix.MTMAN
 ''' </summary>
 Public Class frmLogin
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono sized the window when its Text was still empty (no title bar counted); setting the
+        ' client size again now counts it, as Windows does when it creates the window.
+        ClientSize = ClientSize
+    End Sub
+
     ''' <summary>
     ''' Serves both the Log In button and the context-menu Login item. Input is trimmed, so
     ''' whitespace-only entries are rejected before any network call.

@@ -1003,7 +1003,7 @@ Public Class frmctVessel
     End Sub
 
     Private Sub QuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuitToolStripMenuItem.Click
-        Logout()
+        DisposeApp(Me)
 
     End Sub
     Private Sub cmdD2Minus_Click(sender As Object, e As EventArgs) Handles DateToolStripMenuItem1.Click, cmdD2Minus.Click

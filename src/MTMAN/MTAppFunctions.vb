@@ -42,10 +42,16 @@ Namespace MTMAN
         End Function
 
         ''' <summary>
-        ''' Records the logout of the current login on the server. Returns whether it was saved.
+        ''' Records the logout of the current login on the server. Returns whether it was saved; once
+        ''' it is, the roles of the user who left are cleared, so the next sign-in window starts as a
+        ''' fresh start does.
         ''' </summary>
         Function frmCloseLogin(ByVal LogMode As Int16) As Boolean
-            Return ChkLogout(PbUserData.LoginID, PbUserData.SessionID, LogMode)
+            If Not ChkLogout(PbUserData.LoginID, PbUserData.SessionID, LogMode) Then Return False
+            PbisClient = False
+            PbIsRemote = False
+            PbIsChartering = False
+            Return True
         End Function
     End Module
 End Namespace

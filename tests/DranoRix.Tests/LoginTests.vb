@@ -122,17 +122,32 @@ Public Class LoginTests
     <Fact>
     Public Sub ClosingAWorkspaceSignsOut()
         Ui.Run(Sub()
-                   Dim login = SignIn("agent1", "agent123")
-                   Dim main = Ui.OpenForm(Of frmMain)()
-                   main.LogoutToolStripMenuItem.PerformClick()
+                   SignIn("client1", "client123", admin:=False)
+                   Ui.OpenForm(Of frmMain)().LogoutToolStripMenuItem.PerformClick()
                    Ui.Pump()
                    Assert.True(LoggedOut(PbUserData.LoginID))
-                   Assert.True(Application.OpenForms.OfType(Of frmLogin).Any(Function(f) f IsNot login AndAlso f.Visible))
+
+                   ' The sign-in window shown after a client left starts as a fresh start does.
+                   Dim login = Application.OpenForms.OfType(Of frmLogin).Last(Function(f) f.Visible)
+                   Assert.True(login.ChkAdmin.Visible And login.ChkAdmin.Checked)
+                   login.txtLoginName.Text = "agent1"
+                   login.txtPassword.Text = "agent123"
+                   login.cmdLogin.PerformClick()
+                   Assert.Equal("Login Accepted.", login.lblFailure.Text)
+                   Assert.True(Ui.OpenForm(Of frmMain)().Visible)
 
                    SignIn("charter1", "charter123")
-                   Ui.OpenForm(Of frmctVessel)().QuitToolStripMenuItem.PerformClick()
+                   Ui.OpenForm(Of frmctVessel)().Close()
                    Ui.Pump()
                    Assert.True(LoggedOut(PbUserData.LoginID))
+                   Assert.Null(Ui.OpenForm(Of frmctVessel)())
+
+                   ' Quit returns to the sign-in window.
+                   Dim charter = SignIn("charter1", "charter123")
+                   Ui.OpenForm(Of frmctVessel)().QuitToolStripMenuItem.PerformClick()
+                   Ui.Pump()
+                   Assert.Null(Ui.OpenForm(Of frmctVessel)())
+                   Assert.True(Application.OpenForms.OfType(Of frmLogin).Any(Function(f) f IsNot charter AndAlso f.Visible))
                End Sub)
     End Sub
 End Class
