@@ -317,6 +317,7 @@ Module MTFunctions
 
     Function GetDataViewFromDGV(ByVal datagrid As DataGridView) As DataView
         Try
+            If TypeOf datagrid.DataSource Is DataTable Then Return CType(datagrid.DataSource, DataTable).DefaultView
             Return CType(datagrid.DataSource, DataView)
         Catch ex As Exception
             Return New DataView

@@ -191,35 +191,39 @@ Public Class CharterManTests
                    Position(Q, D, D, "Colombo", "Sri Lanka", "South Asia " & u, 10000)
                    Position(S, D, D, "Colombo", "Sri Lanka", "Indian Ocean " & u, 7500)
                    Dim f = Open()
-                   f.optDOO.Checked = True
-                   f.dtpDOE.Value = D
-                   Assert.Equal(P & "," & Q & "," & S, Shown(f, P, Q, S))
+                   ' By date of e-mail (the grid is bound to the table), then by open date (to a view).
+                   For Each ByOpenDate In {False, True}
+                       f.optDOO.Checked = ByOpenDate
+                       f.dtpDOE.Value = D
+                       f.optCapacity.Checked = True
+                       Assert.Equal(P & "," & Q & "," & S, Shown(f, P, Q, S))
 
-                   f.txtPort.Text = "Colombo"
-                   f.cmdFind.PerformClick()
-                   Assert.Equal(Q & "," & S, Shown(f, P, Q, S))
-                   f.txtRegion.Text = "South Asia " & u
-                   f.cmdFind.PerformClick()
-                   Assert.Equal(Q, Shown(f, P, Q, S))
-                   f.txtPort.Text = ""
-                   f.txtCountry.Text = "india"
-                   f.cmdFind.PerformClick()
-                   Assert.Equal(P, Shown(f, P, Q, S))
+                       f.txtPort.Text = "Colombo"
+                       f.cmdFind.PerformClick()
+                       Assert.Equal(Q & "," & S, Shown(f, P, Q, S))
+                       f.txtRegion.Text = "South Asia " & u
+                       f.cmdFind.PerformClick()
+                       Assert.Equal(Q, Shown(f, P, Q, S))
+                       f.txtPort.Text = ""
+                       f.txtCountry.Text = "india"
+                       f.cmdFind.PerformClick()
+                       Assert.Equal(P, Shown(f, P, Q, S))
 
-                   ' Capacity bounds are exclusive and count only with Ignore Capacity cleared.
-                   f.txtCountry.Text = ""
-                   f.txtRegion.Text = u
-                   f.txtCapacity.Text = "5000"
-                   f.txtCapacity2.Text = "10000"
-                   f.cmdFind.PerformClick()
-                   Assert.Equal(P & "," & Q & "," & S, Shown(f, P, Q, S))
-                   f.optCapacity.Checked = False
-                   f.cmdFind.PerformClick()
-                   Assert.Equal(S, Shown(f, P, Q, S))
+                       ' Capacity bounds are exclusive and count only with Ignore Capacity cleared.
+                       f.txtCountry.Text = ""
+                       f.txtRegion.Text = u
+                       f.txtCapacity.Text = "5000"
+                       f.txtCapacity2.Text = "10000"
+                       f.cmdFind.PerformClick()
+                       Assert.Equal(P & "," & Q & "," & S, Shown(f, P, Q, S))
+                       f.optCapacity.Checked = False
+                       f.cmdFind.PerformClick()
+                       Assert.Equal(S, Shown(f, P, Q, S))
 
-                   f.cmdReset.PerformClick()
-                   Assert.Equal("", f.txtRegion.Text & f.txtPort.Text & f.txtCapacity.Text)
-                   Assert.Equal(P & "," & Q & "," & S, Shown(f, P, Q, S))
+                       f.cmdReset.PerformClick()
+                       Assert.Equal("", f.txtRegion.Text & f.txtPort.Text & f.txtCapacity.Text)
+                       Assert.Equal(P & "," & Q & "," & S, Shown(f, P, Q, S))
+                   Next
                End Sub)
     End Sub
 
