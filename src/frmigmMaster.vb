@@ -332,8 +332,13 @@ Public Class frmigmMaster
 #End Region
 
 #Region "Print and Export"
+    ''' <summary>
+    ''' Prints the voyage selected in this list, whichever IGM the cargo form chose since.
+    ''' </summary>
     Private Sub cmdPrint_Click(sender As Object, e As EventArgs) Handles cmdForm3.Click, cmdCheckList.Click
-        If PbUserData.SelIGMID = 0 Then Exit Sub
+        Dim igm As DataRowView = SelectedVoyage()
+        If igm Is Nothing Then Exit Sub
+        PbUserData.SelIGMID = chkNull0(igm("igmID"))
         pbReportFormNames = If(sender Is cmdForm3, ReportFormNames.form3, ReportFormNames.igmchecklist)
         Dim frm As New FrmForm3
         frm.Show()

@@ -102,9 +102,9 @@ Public Class frmjsonMaster
         FormMode = emConstants.ModeModify
         SelIgmID = chkNull0(dr("IgmID"))
         txtJobNo.Text = chkNull0(dr("JobNo")).ToString
-        If Not IsDBNull(dr("JobDate")) Then dtpJobDate.Value = dr("JobDate")
+        dtpJobDate.Value = ClsData.ChkDate(dr("JobDate"))
         txtIGMNo.Text = chkNull0(dr("IGMNo")).ToString
-        If Not IsDBNull(dr("IGMDate")) Then dtpIGMDate.Value = dr("IGMDate")
+        dtpIGMDate.Value = ClsData.ChkDate(dr("IGMDate"))
         txtCustCode.Text = chkNull(dr("CustCode"))
         txtIceGateID.Text = chkNull(dr("IceGateID"))
         txtVoyageNo.Text = chkNull(dr("VoyageNo"))
@@ -118,7 +118,7 @@ Public Class frmjsonMaster
         txtTerminalOCode.Text = chkNull(dr("TerminalOCode"))
         txtLightHouseDues.Text = chkNull0(dr("LightHouseDues")).ToString
         txtCargoDesc.Text = chkNull(dr("CargoDesc"))
-        If Not IsDBNull(dr("ExpArrDate")) Then dtpExpArrDate.Value = dr("ExpArrDate")
+        dtpExpArrDate.Value = ClsData.ChkDate(dr("ExpArrDate"))
         txtPortOfArrival.Text = chkNull(dr("PortOfArrival"))
         txtPortOfOrigin.Text = chkNull(dr("PortOfOrigin"))
         txtLastPortCalled.Text = chkNull(dr("LastPortCalled"))
@@ -185,6 +185,10 @@ Public Class frmjsonMaster
     ''' </summary>
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
         Try
+            If AgentPortID() = 0 Then
+                MsgBox("Select the Agent Port of the voyage.", MsgBoxStyle.Exclamation, "Voyage Master (JSON)")
+                Exit Sub
+            End If
             Dim RetStatus As String = SaveVoyageDetailsJson(If(FormMode = emConstants.ModeAdd, 0, SelIgmID), AgentPortID(), Val(txtJobNo.Text),
                 Format(dtpJobDate.Value, "yyyy-MM-dd"), txtCustCode.Text.Trim, txtIGMNo.Text.Trim, Format(dtpIGMDate.Value, "yyyy-MM-dd"),
                 txtIMOVesselCode.Text.Trim, txtVesselCode.Text.Trim, txtVoyageNo.Text.Trim, txtShipLineCode.Text.Trim,

@@ -91,4 +91,14 @@ INSERT INTO lstcodelist (clcodetype, clcode, clcodename, clcodedesc) VALUES
     ('Nat_cargo', 'P',    'Non containerised packages', 'Nature of cargo'),
     ('Nat_cargo', 'LB',   'Liquid bulk',               'Nature of cargo'),
     ('Nat_cargo', 'DB',   'Dry bulk',                  'Nature of cargo'),
-    ('Nat_cargo', 'CP',   'Part of the consignment is containerised', 'Nature of cargo');
+    ('Nat_cargo', 'CP',   'Part of the consignment is containerised', 'Nature of cargo'),
+    ('PURP_CALL', '1',    'Cargo operations',          'Purpose of call (UN/EDIFACT 8025)'),
+    ('PURP_CALL', '2',    'Passenger movement',        'Purpose of call (UN/EDIFACT 8025)'),
+    ('PURP_CALL', '3',    'Taking bunkers',            'Purpose of call (UN/EDIFACT 8025)'),
+    ('PURP_CALL', '4',    'Changing crew',             'Purpose of call (UN/EDIFACT 8025)'),
+    ('PURP_CALL', '7',    'Repair',                    'Purpose of call (UN/EDIFACT 8025)'),
+    ('SHIP_TYP',  '3',    'Dry bulk carrier',          'Type of means of transport (UN/EDIFACT 8179)'),
+    ('SHIP_TYP',  '5',    'Gas tanker',                'Type of means of transport (UN/EDIFACT 8179)'),
+    ('SHIP_TYP',  '8',    'Container ship',            'Type of means of transport (UN/EDIFACT 8179)'),
+    ('SHIP_TYP',  '11',   'Ship',                      'Type of means of transport (UN/EDIFACT 8179)'),
+    ('SHIP_TYP',  '12',   'Ship tanker',               'Type of means of transport (UN/EDIFACT 8179)');

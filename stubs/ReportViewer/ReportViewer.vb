@@ -1,8 +1,9 @@
 ' Stand-in for the Report Viewer control (Microsoft.ReportViewer.WinForms, namespace
 ' Microsoft.Reporting.WinForms), which is not served for net48 here: only the members FrmForm3 and its
 ' designer use. RefreshReport reads the embedded RDLC layout named by LocalReport.ReportEmbeddedResource
-' and shows, for each data set the layout declares, a header label and a read-only DataGridView (both
-' named after the data set) with the rows of the bound ReportDataSource under the layout's fields.
+' and shows, for each table (Tablix) in the layout's body, a header label and a read-only DataGridView
+' (both named after the table's data set): the table's header texts over its cells' fields, filled from
+' the rows of the bound ReportDataSource. A body without tables shows nothing.
 ' Errors are shown as text in the viewer (a TextBox named "errorText"), as the real control does.
 Imports System.Collections
 Imports System.Collections.ObjectModel
@@ -11,6 +12,7 @@ Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.CompilerServices
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports System.Xml.Linq
 
@@ -102,14 +104,16 @@ Namespace Microsoft.Reporting.WinForms
             Try
                 Dim ns As XNamespace = Nothing
                 Dim layout = LoadLayout(ns)
-                For Each dataSet In layout.Root.Elements(ns + "DataSets").Elements(ns + "DataSet")
-                    Dim name = CStr(dataSet.Attribute("Name"))
+                For Each table In layout.Root.Element(ns + "Body").Descendants(ns + "Tablix")
+                    Dim name = CStr(table.Element(ns + "DataSetName"))
                     Dim source = FindSource(name)
                     If source Is Nothing Then Throw New InvalidOperationException(
                         "A data source instance has not been supplied for the data source '" & name & "'.")
+                    Dim fields = layout.Root.Element(ns + "DataSets").Elements(ns + "DataSet").
+                        Single(Function(d) CStr(d.Attribute("Name")) = name).Element(ns + "Fields").Elements(ns + "Field")
                     Dim header As New Label With {.Name = name & "Header", .Text = name, .AutoSize = True,
                         .Font = New Font(Font, FontStyle.Bold), .Location = New Point(4, top + 4)}
-                    Dim grid = RenderDataSet(name, dataSet.Elements(ns + "Fields").Elements(ns + "Field"), ns, source.Value)
+                    Dim grid = RenderTable(name, table, fields, ns, source.Value)
                     grid.Location = New Point(4, top + 24)
                     body.Controls.Add(header)
                     body.Controls.Add(grid)
@@ -146,15 +150,19 @@ Namespace Microsoft.Reporting.WinForms
             Return Nothing
         End Function
 
-        ' One column per layout field (named and headed by the field's name), one row per item of the
-        ' source; a field's value is the item's column or property named by its DataField.
-        Private Shared Function RenderDataSet(name As String, fields As IEnumerable(Of XElement), ns As XNamespace, value As Object) As DataGridView
+        ' One column per cell of the table's last row, named by the field its =Fields!X.Value shows and
+        ' headed by the text of the first row's cell above it; one row per item of the source. A field's
+        ' value is the item's column or property named by the field's DataField.
+        Private Shared Function RenderTable(name As String, table As XElement, fields As IEnumerable(Of XElement), ns As XNamespace, value As Object) As DataGridView
             Dim grid As New DataGridView With {.Name = name, .ReadOnly = True, .AllowUserToAddRows = False,
                 .AllowUserToDeleteRows = False, .RowHeadersVisible = False, .Width = 800}
+            Dim rows = table.Element(ns + "TablixBody").Element(ns + "TablixRows").Elements(ns + "TablixRow").
+                Select(Function(r) r.Descendants(ns + "Value").Select(Function(v) v.Value).ToList()).ToList()
             Dim dataFields As New List(Of String)
-            For Each field In fields
-                grid.Columns.Add(CStr(field.Attribute("Name")), CStr(field.Attribute("Name")))
-                dataFields.Add(CStr(field.Element(ns + "DataField")))
+            For i = 0 To rows.Last().Count - 1
+                Dim field = Regex.Match(rows.Last()(i), "^=Fields!(\w+)\.Value$").Groups(1).Value
+                grid.Columns.Add(field, rows.First()(i))
+                dataFields.Add(CStr(fields.FirstOrDefault(Function(f) CStr(f.Attribute("Name")) = field)?.Element(ns + "DataField")))
             Next
             If TypeOf value Is IListSource Then value = DirectCast(value, IListSource).GetList()
             If TypeOf value Is IEnumerable AndAlso grid.Columns.Count > 0 Then

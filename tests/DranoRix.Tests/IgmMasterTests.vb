@@ -206,6 +206,14 @@ Public Class IgmMasterTests
                    Dim u = Db.Unique()
                    Dim f = Open(emConstants.ModeAdd)
                    Dim igm = AddVoyage(f, u)
+                   ' The cargo form choosing another IGM does not change the voyage the master prints.
+                   Dim other = AddVoyage(f, CStr(CInt(u) + 1))
+                   Choose(f, "V" & u)
+                   ShowcargoDetailsform(emConstants.ModeAdd)
+                   Dim cargoForm = Ui.OpenForm(Of frmcargoDetails)()
+                   SetSelIDCboListItem(cargoForm.cboIGM, other)
+                   Assert.Equal(other, PbUserData.SelIGMID)
+                   cargoForm.Close()
 
                    For Each button In {f.cmdForm3, f.cmdCheckList}
                        button.PerformClick()

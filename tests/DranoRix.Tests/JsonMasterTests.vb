@@ -40,6 +40,13 @@ Public Class JsonMasterTests
         Return String.Join("|", Ui.Messages(Sub() b.PerformClick()))
     End Function
 
+    ''' <summary>Clicks the voyage's row in the list, as a user does.</summary>
+    Private Sub ShowRow(ByVal f As frmjsonMaster, ByVal VoyageNo As String)
+        Dim r = f.dgvVoyage.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("VoyageNo").Value) = VoyageNo)
+        f.dgvVoyage.GetType.GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(f.dgvVoyage, {New DataGridViewCellEventArgs(0, r.Index)})
+    End Sub
+
     <Fact>
     Public Sub J16_SaveVoyage_WriteJson_ReadsBack()
         Ui.Run(Sub()
@@ -84,7 +91,7 @@ Public Class JsonMasterTests
     End Sub
 
     <Fact>
-    Public Sub J16_ValueOutsideItsConverter_IsRefusedWithoutFile()
+    Public Sub J16_NoAgentPortOrAValueOutsideItsConverter_IsRefused()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim f = OpenJson(emConstants.ModeAdd)
@@ -93,6 +100,11 @@ Public Class JsonMasterTests
                    f.txtJsonFile.Text = FileName
                    FillVoyage(f, u)
                    Assert.Contains("Save or select a voyage first.", Click(f.cmdWriteJson))
+                   Dim Port = f.cboAgentPort.SelectedIndex
+                   f.cboAgentPort.SelectedIndex = 0
+                   Assert.Equal("Select the Agent Port of the voyage.", Click(f.cmdSave))
+                   Assert.Equal(0L, CLng(Db.Scalar("SELECT count(*) FROM IgmMaster WHERE VoyageNo = @p0", "V" & u)))
+                   f.cboAgentPort.SelectedIndex = Port
                    Assert.Contains("Voyage saved.", Click(f.cmdSave))
 
                    ' The vessel code allows 1 to 25 characters.
@@ -105,6 +117,32 @@ Public Class JsonMasterTests
                    f.txtIGMNo.Text = ""
                    Assert.Contains("JSON file not written", Click(f.cmdWriteJson))
                    Assert.False(File.Exists(FileName))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J16_VoyageWithoutIgmDate_FilesNoDateOfTheVoyageShownBefore()
+        Ui.Run(Sub()
+                   Dim u = Db.Unique(), Other = CStr(CInt(u) + 1)
+                   Dim f = OpenJson(emConstants.ModeAdd)
+                   FillVoyage(f, u)
+                   Assert.Contains("Voyage saved.", Click(f.cmdSave))
+                   FillVoyage(f, Other)
+                   Assert.Contains("Voyage saved.", Click(f.cmdSave))
+                   ' This form saves no IGM number or date; the IGM master gave the first voyage its date.
+                   Db.Table("UPDATE IgmMaster SET IGMDate = @p1 WHERE VoyageNo = @p0", "V" & u, #3/3/2025#)
+                   f.cmdLoad.PerformClick()
+
+                   ShowRow(f, "V" & u)
+                   ShowRow(f, "V" & Other)
+                   f.txtIGMNo.Text = "777"
+                   Dim FileName = Path.Combine(Path.GetTempPath(), "igm" & Other & ".json")
+                   f.txtJsonFile.Text = FileName
+                   f.chkGenJSON.Checked = True
+                   f.cboMessageType.SelectedIndex = 0
+                   Assert.Contains("JSON file written", Click(f.cmdWriteJson))
+                   Assert.Equal(Format(Date.Today, "yyyyMMdd"), Prinonex23.FromJson(File.ReadAllText(FileName)).Master.DecRef.MnfstDtRotnDt)
+                   File.Delete(FileName)
                End Sub)
     End Sub
 
