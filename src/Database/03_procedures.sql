@@ -4,16 +4,6 @@
 -- In plpgsql bodies #variable_conflict use_variable makes a bare name the argument; table columns
 -- that share a name with an argument are written with their table alias.
 
--- Sign-in check (GetLogInfo): the active user with that name (any case) and password; no row if none.
-CREATE FUNCTION sp_getuserdetails(username varchar, password varchar)
-RETURNS TABLE("mtUser_ID" int, "mtUserName" varchar, "mtCategory" varchar, "FullName" varchar,
-              "ExtRights" int, "is_SecEnabled" int, "Default_ID" int)
-LANGUAGE sql STABLE
-AS $$
-    SELECT mtuser_id, mtusername, mtcategory, fullname, extrights, is_secenabled, default_id
-    FROM mtuser WHERE active AND lower(mtusername) = lower(username) AND mtpassword = password
-$$;
-
 -- Records a sign-in; loginid (OUTPUT @Loginid) is the new row's id.
 CREATE FUNCTION sp_addlogdetails(userid int, computername varchar, logversion varchar, logas varchar,
                                  logmode int, OUT loginid int)

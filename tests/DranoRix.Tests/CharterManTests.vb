@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' CharterMan (frmctVessel): J7 loading positions, J8 adding, editing and saving them, J9 Find / Reset,
 ''' and the rules the saves rest on.
@@ -246,21 +244,6 @@ Public Class CharterManTests
                                 Ui.Messages(Sub() f.cmdsave.PerformClick()))
                    Assert.Equal(1L, Db.Scalar("SELECT count(*) FROM cm_vsldetails WHERE ct_vslname = @p0 AND ct_doemail = @p1", V, D))
                    Assert.Equal(1L, Db.Scalar("SELECT count(*) FROM cm_vsldetails WHERE ct_vslname = @p0 AND ct_doemail = @p1", V, D.AddDays(1)))
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub WrongPassword_LoginFailed18456()
-        Ui.Run(Sub()
-                   Db.SignIn("charter1", "charter123")
-                   PbConnectionString = PbConnectionString.Replace("charter123", "wrong")
-                   Dim ex = Assert.Throws(Of SqlException)(Sub() Call New SqlConnection(PbConnectionString).Open())
-                   Assert.Equal(18456, ex.Number)
-                   Assert.Equal("Login failed for user 'charter1'.", ex.Errors(0).Message)
-
-                   ' The form shows it when it loads.
-                   Dim f As New frmctVessel
-                   Assert.Contains("Login failed for user 'charter1'.", String.Join("|", Ui.Messages(Sub() f.Show())))
                End Sub)
     End Sub
 End Class

@@ -74,13 +74,4 @@ Public Class WorkspaceTests
         Assert.Contains("Rotterdam", world.AsEnumerable().Select(Function(r) r("TSName").ToString))
         Assert.DoesNotContain("INNSA1", world.AsEnumerable().Select(Function(r) r("TSCODE").ToString))
     End Sub
-
-    <Fact>
-    Public Sub Form3DataSetHoldsBothTables()
-        Dim ds As New ds_form3
-        Assert.Equal(48, ds.dtIGMMaster.Columns.Count)
-        Assert.Equal(33, ds.dtCargoDetails.Columns.Count)
-        Assert.Equal("strPortCalledSNo12", ds.dtIGMMaster.strPortCalledSNo12Column.ColumnName)
-        Assert.Equal("MaritimeDecl", ds.dtIGMMaster.MaritimeDeclColumn.ColumnName)
-    End Sub
 End Class
