@@ -124,18 +124,18 @@ Public Class frmjsonMaster
         txtLastPortCalled.Text = chkNull(dr("LastPortCalled"))
         txtPortCalledSNo12.Text = chkNull(dr("PortCalledSNo12"))
         txtPortCalledSNo13.Text = chkNull(dr("PortCalledSNo13"))
-        chkSBCargo.Checked = (chkNull(dr("SBCargo")) = "Y")
-        chkShipStoreDecl.Checked = (chkNull(dr("ShipStoreDecl")) = "Y")
-        chkCrewListDecl.Checked = (chkNull(dr("CrewListDecl")) = "Y")
-        chkPassengerList.Checked = (chkNull(dr("PassengerList")) = "Y")
-        chkCrewEffectDecl.Checked = (chkNull(dr("CrewEffectDecl")) = "Y")
-        chkMaritimeDecl.Checked = (chkNull(dr("MaritimeDecl")) = "Y")
-        chkCargoDecl.Checked = (chkNull(dr("CargoDecl")) = "Y")
+        chkSBCargo.Checked = (chkNull(dr("SBCargo")) = "Yes")
+        chkShipStoreDecl.Checked = (chkNull(dr("ShipStoreDecl")) = "Yes")
+        chkCrewListDecl.Checked = (chkNull(dr("CrewListDecl")) = "Yes")
+        chkPassengerList.Checked = (chkNull(dr("PassengerList")) = "Yes")
+        chkCrewEffectDecl.Checked = (chkNull(dr("CrewEffectDecl")) = "Yes")
+        chkMaritimeDecl.Checked = (chkNull(dr("MaritimeDecl")) = "Yes")
+        chkCargoDecl.Checked = (chkNull(dr("CargoDecl")) = "Yes")
         chkMultiVoyage.Checked = (chkNull0(dr("MultiVoyage")) <> 0)
     End Sub
 
     Private Function YN(ByVal chk As CheckBox) As String
-        Return If(chk.Checked, "Y", "N")
+        Return If(chk.Checked, "Yes", "No")
     End Function
 
     Private Sub txt_Enter(sender As Object, e As EventArgs) Handles txtJobNo.Enter, txtIGMNo.Enter, txtCustCode.Enter, txtIceGateID.Enter,

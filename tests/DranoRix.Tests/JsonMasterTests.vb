@@ -147,7 +147,7 @@ Public Class JsonMasterTests
     End Sub
 
     <Fact>
-    Public Sub J16_ModeDecidesTheStartingFields()
+    Public Sub J16_ModeDecidesTheStartingFields_FlagsReadAsTheIgmMasterSavesThem()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim f = OpenJson(emConstants.ModeAdd)
@@ -155,11 +155,25 @@ Public Class JsonMasterTests
                    Assert.Contains("Voyage saved.", Click(f.cmdSave))
                    f.Close()
 
+                   ' The IGM master keeps the declaration flags as Yes / No.
+                   ShowIgmMasterform(emConstants.ModeModify)
+                   Dim Igm = Ui.OpenForm(Of frmigmMaster)()
+                   Igm.dgvVoyage.CurrentCell = Igm.dgvVoyage.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("VoyageNo").Value) = "V" & u).Cells("VoyageNo")
+                   Igm.cboSBCargo.SelectedIndex = 0
+                   Assert.Contains("Voyage saved.", Click(Igm.cmdSave))
+                   Igm.Close()
+
                    f = OpenJson(emConstants.ModeModify)
                    Dim Row = f.dgvVoyage.CurrentRow
                    Assert.NotEqual("", f.txtVoyageNo.Text)
                    Assert.Equal(CStr(Row.Cells("VoyageNo").Value), f.txtVoyageNo.Text)
                    Assert.Equal(CStr(Row.Cells("VesselCode").Value), f.txtVesselCode.Text)
+                   ShowRow(f, "V" & u)
+                   Assert.True(f.chkSBCargo.Checked)
+                   Assert.False(f.chkShipStoreDecl.Checked)
+                   Assert.Contains("Voyage saved.", Click(f.cmdSave))
+                   Assert.Equal("Yes", Db.Scalar("SELECT SBCargo FROM IgmMaster WHERE VoyageNo = @p0", "V" & u))
+                   Assert.Equal("No", Db.Scalar("SELECT ShipStoreDecl FROM IgmMaster WHERE VoyageNo = @p0", "V" & u))
                    f.Close()
 
                    f = OpenJson(emConstants.ModeAdd)
