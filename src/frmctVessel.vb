@@ -324,12 +324,16 @@ Public Class frmctVessel
 
 
             dgvVesselEntry.EndEdit()
+            ' Ends the edit of the current row too, as Windows' grid does when Save takes the focus
+            ' (Mono's grid leaves that row's edit open, and its change would not count).
+            BindingContext(dgvVesselEntry.DataSource).EndCurrentEdit()
 
-            ' Both casts need the grid bound straight to the DataTable set in cmdLoad_Click.
+            ' The changes come from the DataTable loaded in cmdLoad_Click, whether the grid is bound
+            ' to it or, after Find or Reset, to a view of it; rows the filter hides are sent too.
             ' Modified rows are sent first, then added rows, one procedure call each. Deleted rows
             ' are not picked up; deletion goes through the ct_VslDeleted flag instead.
-            Dim dtUpdate As DataTable = CType(dgvVesselEntry.DataSource, DataTable).GetChanges(DataRowState.Modified)
-            Dim dtInsert As DataTable = CType(dgvVesselEntry.DataSource, DataTable).GetChanges(DataRowState.Added)
+            Dim dtUpdate As DataTable = GetDataViewFromDGV(dgvVesselEntry).Table.GetChanges(DataRowState.Modified)
+            Dim dtInsert As DataTable = GetDataViewFromDGV(dgvVesselEntry).Table.GetChanges(DataRowState.Added)
             Dim sqlstr As String = ""
             Dim retstatus As String = ""
 

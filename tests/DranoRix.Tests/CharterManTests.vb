@@ -180,7 +180,7 @@ Public Class CharterManTests
     End Sub
 
     <Fact>
-    Public Sub J9_FindByPortCountryRegionCapacity_Reset()
+    Public Sub J9_FindByPortCountryRegionCapacity_Reset_SaveWhatWasFound()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim P = "P" & u, Q = "Q" & u, S = "S" & u
@@ -222,6 +222,14 @@ Public Class CharterManTests
                        Assert.Equal("", f.txtRegion.Text & f.txtPort.Text & f.txtCapacity.Text)
                        Assert.Equal(P & "," & Q & "," & S, Shown(f, P, Q, S))
                    Next
+
+                   ' What Find shows can be edited and saved.
+                   f.optDOE.Checked = True
+                   f.txtPort.Text = "Colombo"
+                   f.cmdFind.PerformClick()
+                   Type(f, Row(f, Q), "ct_VslRemarks", "FIXED " & u)
+                   Assert.Contains(" - Success.", Save(f))
+                   Assert.Equal("FIXED " & u, Db.Scalar("SELECT ct_vslremarks FROM cm_vsldetails WHERE ct_vslname = @p0", Q))
                End Sub)
     End Sub
 
