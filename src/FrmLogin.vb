@@ -203,7 +203,7 @@ Public Class frmLogin
     End Sub
     ''' <summary>
     ''' Asks the server to end the session for this machine name. It needs both fields filled and is
-    ''' refused for non-remote users.
+    ''' refused on an office installation (PbIsRemote, from App.config's IsRemote).
     ''' </summary>
     Private Sub RequestLogoutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RequestLogoutToolStripMenuItem.Click
         If PbIsRemote = False Then
@@ -232,7 +232,7 @@ Public Class frmLogin
     End Sub
 
     ''' <summary>
-    ''' Returns False for non-remote users, for any exception (after a message box), and for any
+    ''' Returns False on an office installation, for any exception (after a message box), and for any
     ''' reply whose DataSetName is not "LOGINSUCCESS".
     ''' </summary>
     Function AutoLogout(ByVal username As String, ByVal password As String, ByVal stationname As String, ByVal Logmode As Integer) As Boolean
@@ -275,7 +275,7 @@ Public Class frmLogin
                    "Tip:" & vbTab & "Please Use Alternate Server (CTRL+F8) or Contact the HelpDesk.", vbOKOnly Or vbExclamation, "Server/Connection Problem:")
             Return False
         Finally
-            ' The status window is disposed on every path, including the early non-remote return.
+            ' The status window is disposed on every path, including the early office-installation return.
             lfrmstatus.Dispose()
         End Try
 

@@ -11,7 +11,6 @@ CREATE TABLE mtuser (
     ismanager      boolean NOT NULL DEFAULT false,
     ischartering   boolean NOT NULL DEFAULT false,
     isclient       boolean NOT NULL DEFAULT false,
-    isremote       boolean NOT NULL DEFAULT false,
     extrights      int DEFAULT 0,
     is_secenabled  int DEFAULT 0,
     default_id     int DEFAULT 0,   -- the user's default agent port (lstagentport.agentportid)

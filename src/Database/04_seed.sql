@@ -1,11 +1,11 @@
 -- Seed: the pick lists and the users. Everything else the tests make themselves.
 
 -- Users (passwords plain, as the sign-in service and the SQL Server stand-in check them).
-INSERT INTO mtuser (mtusername, mtpassword, fullname, mtcategory, ismanager, ischartering, isclient, isremote, default_id) VALUES
-    ('agent1',   'agent123',   'Agent One',   'ADMN', true,  false, false, false, 1),
-    ('charter1', 'charter123', 'Charter One', 'ADMN', true,  true,  false, false, 0),
-    ('client1',  'client123',  'Client One',  'CL1',  false, false, true,  true,  0),
-    ('remote1',  'remote123',  'Remote One',  'MT',   true,  false, false, true,  0);
+INSERT INTO mtuser (mtusername, mtpassword, fullname, mtcategory, ismanager, ischartering, isclient, default_id) VALUES
+    ('agent1',   'agent123',   'Agent One',   'ADMN', true,  false, false, 1),
+    ('charter1', 'charter123', 'Charter One', 'ADMN', true,  true,  false, 0),
+    ('client1',  'client123',  'Client One',  'CL1',  false, false, true,  0),
+    ('remote1',  'remote123',  'Remote One',  'MT',   true,  false, false, 0);
 
 -- Ports: India by customs location code, the world by UN/LOCODE (ids as in src/Data/PortList*.xml).
 INSERT INTO lstportcountry (id, portcode, portname, countrycode, countryname) VALUES

@@ -32,7 +32,6 @@ Namespace MTMAN
                 PbUserData.isManager = CBool(.Item("isManager"))
                 PbIsChartering = CBool(.Item("isChartering"))
                 PbisClient = CBool(.Item("isClient"))
-                PbIsRemote = CBool(.Item("isRemote"))
             End With
             PbUserData.Password = Password
 
@@ -49,7 +48,6 @@ Namespace MTMAN
         Function frmCloseLogin(ByVal LogMode As Int16) As Boolean
             If Not ChkLogout(PbUserData.LoginID, PbUserData.SessionID, LogMode) Then Return False
             PbisClient = False
-            PbIsRemote = False
             PbIsChartering = False
             Return True
         End Function

@@ -18,7 +18,7 @@ Module Login
             cn.Open()
             Dim t As New DataTable("Table")
             Using cmd As New NpgsqlCommand("SELECT mtusername, mtcategory, ''::varchar AS ""SESSIONID"", mtuser_id AS ""mtUser_id"", fullname, 0 AS ""LoginID"", ismanager AS ""isManager"", " &
-                                           "ischartering AS ""isChartering"", isclient AS ""isClient"", isremote AS ""isRemote"", default_id AS ""Default_ID"" " &
+                                           "ischartering AS ""isChartering"", isclient AS ""isClient"", default_id AS ""Default_ID"" " &
                                            "FROM mtuser WHERE active AND lower(mtusername) = lower(@u) AND mtpassword = @p", cn)
                 cmd.Parameters.AddWithValue("u", If(userName, ""))
                 cmd.Parameters.AddWithValue("p", If(password, ""))

@@ -8,7 +8,6 @@ Public Class LoginTests
     ''' <summary>Fills the sign-in window as a user does and presses Log In.</summary>
     Private Function SignIn(ByVal user As String, ByVal password As String, Optional ByVal admin As Boolean = True) As frmLogin
         PbisClient = False
-        PbIsRemote = False
         Dim login As New frmLogin
         login.Show()
         login.ChkAdmin.Checked = admin
@@ -23,11 +22,19 @@ Public Class LoginTests
         Return Not IsDBNull(Db.Scalar("SELECT logouttime FROM mtloginlog WHERE loginid = @p0", LoginID))
     End Function
 
+    Private Function ServiceLog() As String()
+        Return File.ReadAllLines(Path.Combine(If(Environment.GetEnvironmentVariable("DRX_RUN"), "/tmp/dranorix"), "PrivaNoService.log"))
+    End Function
+
     <Fact>
     Public Sub StartShowsTheSignInWindow()
         Ui.Run(Sub()
                    Dim app As New Global.DranoRix.My.MyApplication
                    Dim inner = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                   ' The start reads the installation's IsRemote (true in App.config).
+                   PbIsRemote = False
+                   app.GetType.GetMethod("OnStartup", inner).Invoke(app, {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
+                   Assert.True(PbIsRemote)
                    app.GetType.GetMethod("OnCreateMainForm", inner).Invoke(app, Nothing)
                    Dim login = Assert.IsType(Of frmLogin)(app.GetType.GetProperty("MainForm", inner).GetValue(app))
                    login.Show()
@@ -92,8 +99,7 @@ Public Class LoginTests
                        Assert.Equal({"Alternate Server Selected!"}, said)
                        SignIn("charter1", "charter123")
                        Assert.NotNull(Ui.OpenForm(Of frmctVessel)())
-                       Dim log = File.ReadAllLines(Path.Combine(If(Environment.GetEnvironmentVariable("DRX_RUN"), "/tmp/dranorix"), "PrivaNoService.log"))
-                       Assert.Equal("/PrivaNoService2.asmx GetLogin charter1", log.Last())
+                       Assert.Equal("/PrivaNoService2.asmx GetLogin charter1", ServiceLog().Last())
                    Finally
                        PbAlternateServer = False
                    End Try
@@ -101,21 +107,31 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Public Sub RequestLogoutEndsTheRemoteSessionOnly()
+    Public Sub RequestLogoutClosesASessionLeftOpen_OnARemoteInstallationOnly()
         Ui.Run(Sub()
+                   ' A session left open: signed in, and the program ended without signing out.
+                   Assert.True(GetLogInfoFromWeb("remote1", "remote123", 100))
+                   Dim LeftOpen = PbUserData.LoginID
                    Dim login As New frmLogin
                    login.Show()
                    login.txtLoginName.Text = "remote1"
                    login.txtPassword.Text = "remote123"
+
+                   ' An office installation refuses it and sends nothing.
                    PbIsRemote = False
+                   Dim Sent = ServiceLog().Length
                    Assert.Equal({"Logout Request Only Available for Remote users!"},
                                 Ui.Messages(Sub() login.RequestLogoutToolStripMenuItem.PerformClick()))
+                   Assert.Equal(Sent, ServiceLog().Length)
 
-                   Assert.True(GetLogInfoFromWeb("remote1", "remote123", 100))
-                   Assert.True(PbIsRemote)
-                   Dim said = Ui.Messages(Sub() login.RequestLogoutToolStripMenuItem.PerformClick())
-                   Assert.Equal({"Successfully Logged Out"}, said)
-                   Assert.True(LoggedOut(PbUserData.LoginID))
+                   ' A remote one, as App.config sets it.
+                   PbIsRemote = True
+                   login.txtPassword.Text = "wrong"
+                   Assert.Equal({"Logging out failed. Contact Help Line!"}, Ui.Messages(Sub() login.RequestLogoutToolStripMenuItem.PerformClick()))
+                   Assert.False(LoggedOut(LeftOpen))
+                   login.txtPassword.Text = "remote123"
+                   Assert.Equal({"Successfully Logged Out"}, Ui.Messages(Sub() login.RequestLogoutToolStripMenuItem.PerformClick()))
+                   Assert.True(LoggedOut(LeftOpen))
                End Sub)
     End Sub
 
