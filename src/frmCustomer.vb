@@ -48,6 +48,9 @@ Public Class frmCustomer
                 adapter.SelectCommand.Parameters.AddWithValue("@CustType", SelCustType)
                 adapter.Fill(ds)
             End Using
+            ' Back to the first column before its columns are rebuilt: Mono's grid keeps its first scrolled
+            ' column across the rebuild, and painting it then throws and freezes the window.
+            If dgvCustomers.Rows.Count > 0 Then dgvCustomers.CurrentCell = dgvCustomers.Rows(0).Cells(0)
             SetGridStyleCustList(dgvCustomers, ds, SelCustType)
             dgvCustomers.DataSource = ds.Tables(0).DefaultView
             lblinfo.Text = ds.Tables(0).Rows.Count & " Customer(s)"

@@ -77,6 +77,9 @@ Public Class frmigmMaster
                 da.SelectCommand.CommandText &= "WHERE AgentPortID IN (" & ports & ") ORDER BY IgmID DESC"
                 da.Fill(ds)
             End Using
+            ' Back to the first column before its columns are rebuilt: Mono's grid keeps its first scrolled
+            ' column across the rebuild, and painting it then throws and freezes the window.
+            If dgvVoyage.Rows.Count > 0 Then dgvVoyage.CurrentCell = dgvVoyage.Rows(0).Cells(0)
             SetGridStyleVoyageList(dgvVoyage, ds)
             dgvVoyage.DataSource = ds.Tables(0).DefaultView
             Return FilterVoyages()

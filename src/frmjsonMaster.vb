@@ -56,6 +56,9 @@ Public Class frmjsonMaster
             da.SelectCommand.Parameters.AddWithValue("@AgentPortID", AgentPortID())
             da.Fill(dt)
         End Using
+        ' Back to the first column before its columns are rebuilt: Mono's grid keeps its first scrolled
+        ' column across the rebuild, and painting it then throws and freezes the window.
+        If dgvVoyage.Rows.Count > 0 Then dgvVoyage.CurrentCell = dgvVoyage.Rows(0).Cells(0)
         SetGridStyleVoyageList(dgvVoyage, Nothing)
         dgvVoyage.DataSource = dt.DefaultView
     End Sub
