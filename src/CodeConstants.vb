@@ -494,7 +494,7 @@ Module CodeConstants
         ''' groups that do not exist. Here the 31st is allowed only in months 1, 3, 5, 7, 8, 10 and
         ''' 12, and the 29th and 30th in months other than 2.
         ''' </summary>
-        Public Const RegExDateyyyymmdd1 As String = " ^ (?(?:1[6-9]|[2-9]\d)?\d{2})(?:(?:(\/|-|\.)(?:0?[13578]|1[02])\1(?:31))|(?:(\/|-|\.)(?:0?[13-9]|1[0-2])\2(?:29|30)))$|"
+        Public Const RegExDateyyyymmdd1 As String = "^(?:(?:1[6-9]|[2-9]\d)?\d{2})(?:(?:(\/|-|\.)(?:0?[13578]|1[02])\1(?:31))|(?:(\/|-|\.)(?:0?[13-9]|1[0-2])\2(?:29|30)))$|"
         ''' <summary>
         ''' Accepts 29 February only for leap years: years divisible by 4, or century years
         ''' divisible by 400. The separator before the day must repeat the one after the year.
@@ -512,7 +512,7 @@ Module CodeConstants
         ''' Up to eight integer digits and at most two decimals, with an optional minus.
         ''' "12345678.99", ".5" and "7." all match; "123456789" does not.
         ''' </summary>
-        Public Const RegCurrency As String = "(^-?\d\d{0,7}\.\d{0,2}$)|(^-?\d\d{0,7}$)|(^-?\.\d\d{0,2}$)"
+        Public Const RegCurrency As String = "(^-?\d\d{0,7}\.\d{0,2}$)|(^-?\d\d{0,7}$)|(^-?\.\d\d{0,1}$)"
         ''' <summary>
         ''' An optional minus followed by one to eight digits, so the largest accepted value is
         ''' 99999999.
@@ -521,7 +521,7 @@ Module CodeConstants
         ''' <summary>
         ''' Up to seven integer digits and at most three decimals, e.g. "1234567.891" or ".125".
         ''' </summary>
-        Public Const RegWeight As String = "(^-?\d\d{0,6}\.\d{0,3}$)|(^-?\d\d{0,6}$)|(^-?\.\d\d{0,3}$)"
+        Public Const RegWeight As String = "(^-?\d\d{0,6}\.\d{0,3}$)|(^-?\d\d{0,6}$)|(^-?\.\d\d{0,2}$)"
         Public Const RegPercent As String = "(^-?\d\d{0,1}\.\d{0,2}$)|(^-?\d\d{0,1}$)|(^-?\.\d\d{0,1}$)"
 
         ''' <summary>
@@ -540,10 +540,10 @@ Module CodeConstants
         ''' Without anchors it also matches inside longer text.
         ''' </summary>
         Public Const RegEmail As String = "\w+[@][^\s]+"
-        Public Const RegEmail2 As String = "[a-z0-9!#$%&'*+/=?^_`{|}~-]+(?:\.[a-z0-9!#$%&'*+/=?^_`{|}~-]+)*@(?:[a-z0-9](?:[a-z0-9-]*[a-z0-9]"
+        Public Const RegEmail2 As String = "[a-z0-9!#$%&'*+/=?^_`{|}~-]+(?:\.[a-z0-9!#$%&'*+/=?^_`{|}~-]+)*@(?:[a-z0-9](?:[a-z0-9-]*[a-z0-9])?)"
 
-        Public Const RegAlpha As String = "[a-z]\[A-Z]\w"
-        Public Const RegAlphaNum As String = "[0-9]\[a-z]\[A-Z]\w"
+        Public Const RegAlpha As String = "[a-zA-Z]\w*"
+        Public Const RegAlphaNum As String = "[0-9a-zA-Z]\w*"
 
         Public Const RegCreditYear As String = ""
 
