@@ -15,6 +15,8 @@ Module CodeFunctions
                 MsgBox("Directory Not Created. Please create " + FolderName + "Manually.", MsgBoxStyle.Critical, "Error: DranoRix® 2.21")
                 CreateFolder = False
             End Try
+        Else
+            CreateFolder = True
         End If
     End Function
     Public Function CreateTempFolder() As Boolean
@@ -163,9 +165,9 @@ Module CodeFunctions
         Try
             conn.Open()
             Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
-            Do While reader.Read()
-            Loop
+            DataReader.Load(reader)
             reader.Close()
+            GetDataReader = True
         Catch ex As Exception
             GetDataReader = False
         Finally
@@ -418,10 +420,10 @@ Module CodeFunctions
             If ds.Tables(0).Rows.Count <> 0 Then 'Datarow can be scalar value also.. handle it accordingly
                 GetLogTime = ds.Tables(0).Rows(0).Item("timenow")
             Else
-                GetLogTime = "NULL"
+                GetLogTime = Date.Now
             End If
         Catch ex As Exception
-            GetLogTime = "NULL"
+            GetLogTime = Date.Now
         End Try
     End Function
     Public Function ShowHelp(Optional ByVal ID As Integer = 0) As Boolean
@@ -491,8 +493,9 @@ Module CodeFunctions
     End Function
     Public Function readDoc(ByVal file_name As String)
         If System.IO.File.Exists(file_name) Then
-            Dim stream As New System.IO.FileStream(file_name, IO.FileMode.Open, IO.FileAccess.Read)
-            Return New System.IO.BinaryReader(stream).Read
+            Using stream As New System.IO.FileStream(file_name, IO.FileMode.Open, IO.FileAccess.Read)
+                Return New System.IO.BinaryReader(stream).ReadBytes(CInt(stream.Length))
+            End Using
         Else
             Return False
         End If
@@ -641,6 +644,7 @@ Module CodeFunctions
                     StartWithWindows = False
                 End Try
             End If
+            key.Close()
         Catch
             StartWithWindows = False
         End Try
@@ -661,6 +665,7 @@ Module CodeFunctions
             Dim MyScreenCap As ClsScreenCap = New ClsScreenCap
             MyScreenCap.CaptureScreenToFile(FileName, Imaging.ImageFormat.Jpeg)
             MsgBox("The Screen is captured as JPG file and is stored in " + FileName, 64, "Info: DranoRix® 2.21")
+            CaptureScreen = True
         Catch ex As Exception
             MsgBox(ex.Message.ToString())
             MsgBox("Screen Capture failed!", 64, "Error: DranoRix® 2.21")
@@ -678,7 +683,8 @@ Module CodeFunctions
         Try
             RTFInfo.SaveFile(CodeConstants.pbInfoFileName, RichTextBoxStreamType.RichText)
         Catch ex As Exception
-            RTFInfo.Text = "You can use this HelpPad as temporary Space!"
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error: DranoRix® 2.21")
+            SaveInfoFile = False
         End Try
     End Function
     Public Function GetFriendlyDate(ByVal src As DateTime) As String
@@ -725,7 +731,7 @@ Module CodeFunctions
             Dim myWordPs As Process() = Process.GetProcesses
             For MyProc As Integer = 0 To myWordPs.GetUpperBound(0)
                 If myWordPs(MyProc).MainWindowHandle.ToString = MyWord.Hwnd.ToString Then
-                    Dim killWord As Integer = CInt(myWordPs(MyProc).Id)
+                    GetWordID = CInt(myWordPs(MyProc).Id)
                     Exit For
                 End If
             Next
@@ -754,6 +760,8 @@ Module CodeFunctions
                         Exit Function
                     Else
                         MessageBox.Show("Please close Word before Sending Files.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        CloseWordApp = False
+                        Exit Function
                     End If
                 End If
             End If
@@ -1283,7 +1291,7 @@ Module CodeFunctions
                 arrStr = SplitString(line1.Trim + " " + line2.Trim + " " + line3.Trim, 35)
                 line1 = arrStr(0)
                 line2 = arrStr(1)
-                line3 = arrStr(2)
+                If arrStr.Length > 2 Then line3 = arrStr(2) Else line3 = ""
                 txtr.Text = line1 + vbCrLf + line2 + vbCrLf + line3
             Else
                 txtr.Text = line1 + vbCrLf + line2 + vbCrLf + line3
