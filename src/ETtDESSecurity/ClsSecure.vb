@@ -128,6 +128,8 @@ Namespace ETtDESSecurity
                 Console.WriteLine("Processed {0} bytes, {1} bytes total", len, rdlen)
             End While
             encStream.Close()
+            fin.Close()
+            EncryptData = True
         End Function
 
         Function DecryptData(ByVal inName As String, ByVal outName As String, ByVal desKey As Byte(), ByVal desIV As Byte()) As Boolean
@@ -155,6 +157,8 @@ Namespace ETtDESSecurity
                 Console.WriteLine("Processed {0} bytes, {1} bytes total", len, rdlen)
             End While
             encStream.Close()
+            fin.Close()
+            DecryptData = True
         End Function
     End Class
 
