@@ -74,6 +74,10 @@ Public Class frmLogin
                     lopframe = New frmMain
                 End If
 
+                If lopframe Is Nothing Then
+                    Throw New InvalidOperationException("No workspace is available for this account.")
+                End If
+
                 Me.Hide()
                 lFrmStatus.Close()
                 lFrmStatus.Dispose()
@@ -179,7 +183,12 @@ Public Class frmLogin
         Try
             If PrevInstance() = True Then
                 MsgBox("The application is already running! Changing to the previously opened instance!", vbInformation, "DranoRix® 2.21")
-                AppActivate(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)(0).Id)
+                For Each p As Process In Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)
+                    If p.Id <> Process.GetCurrentProcess.Id Then
+                        AppActivate(p.Id)
+                        Exit For
+                    End If
+                Next
                 Application.Exit()
             End If
         Catch
@@ -238,6 +247,9 @@ Public Class frmLogin
     Function AutoLogout(ByVal username As String, ByVal password As String, ByVal stationname As String, ByVal Logmode As Integer) As Boolean
         Dim ResultData As DataSet
         Dim lfrmstatus As New frmStatus
+        ' Declared as Object so that either generated client type can be assigned. The calls
+        ' below are resolved at run time.
+        Dim empireServer As Object = Nothing
         Try
             If PbIsRemote = False Then
                 Return False
@@ -245,9 +257,6 @@ Public Class frmLogin
 
             lfrmstatus.Show("Connecting to Central Server...")
 
-            ' Declared as Object so that either generated client type can be assigned. The calls
-            ' below are resolved at run time.
-            Dim empireServer As Object
             If PbAlternateServer = False Then
                 empireServer = New VelmeFen.PrivaNoServiceSoapClient
             Else
@@ -271,6 +280,9 @@ Public Class frmLogin
                 Return False
             End If
         Catch ex As Exception
+            If empireServer IsNot Nothing Then
+                empireServer.Abort()
+            End If
             MsgBox("Server/Connection Failed or Server Not responding." & vbNewLine & vbNewLine &
                    "Tip:" & vbTab & "Please Use Alternate Server (CTRL+F8) or Contact the HelpDesk.", vbOKOnly Or vbExclamation, "Server/Connection Problem:")
             Return False
