@@ -317,7 +317,7 @@ Public Class ClsData
 #Region "Validation Checks"
 
 	''' <summary>
-	''' Returns True even for an empty box; the only signal is the error text. An untagged box
+	''' Returns False for an empty box and sets the error text; success clears it. An untagged box
 	''' compares equal to "" and is shown as "Field".
 	''' </summary>
 	Public Shared Function IsValidName(ByVal txt As TextBox, ByVal ErrProvider As ErrorProvider) As Boolean
@@ -330,8 +330,9 @@ Public Class ClsData
 			End If
 			If txt.TextLength = 0 Then
 				ErrProvider.SetError(txt, FldName & ErEmptyMessage)
-
+				Return False
 			End If
+			ErrProvider.SetError(txt, "")
 			Return True
 		Catch
 			Return False
@@ -371,7 +372,7 @@ Public Class ClsData
 
 	''' <summary>
 	''' An empty box fails IsNumeric too, so the number message replaces the empty message. The
-	''' result is True unless an exception occurs.
+	''' result is False for empty or non-numeric text; success clears any earlier error.
 	''' </summary>
 	Public Shared Function IsValidNumber(ByVal txt As TextBox, ByVal ErrProvider As ErrorProvider) As Boolean
 		Try
@@ -386,7 +387,9 @@ Public Class ClsData
 			End If
 			If (Not IsNumeric(txt.Text) = True) Then
 				ErrProvider.SetError(txt, FldName & " Should be a Valid Number")
+				Return False
 			End If
+			ErrProvider.SetError(txt, "")
 			Return True
 		Catch
 			Return False
@@ -427,7 +430,7 @@ Public Class ClsData
 		End Try
 	End Function
 	''' <summary>
-	''' Bad input is reported by throwing. The result is never assigned, so it is always False.
+	''' Bad input is reported by throwing. The result is True when no exception is thrown.
 	''' Nothing is checked unless ReqField is True.
 	''' </summary>
 	Public Shared Function IsValidEmail(ByVal txt As TextBox, Optional ByVal ReqField As Boolean = False) As Boolean
@@ -446,6 +449,7 @@ Public Class ClsData
 				Throw New Exception("E-mail address must be in a valid e-mail address format." & ControlChars.Cr & "For example 'info@company.example'")
 			End If
 		End If
+		Return True
 	End Function
 
 #End Region
