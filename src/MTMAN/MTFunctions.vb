@@ -89,7 +89,7 @@ Module MTFunctions
 
             txtinfo.Text = "FILE DETAILS NOT AVAILABLE"
 
-            Return True
+            Return False
         End Try
     End Function
     Function ChkFileDetailsOpen(ByVal txtinfo As TextBox, ByVal dt As DataTable, ByVal TempAvailable As Boolean) As Boolean
@@ -97,7 +97,7 @@ Module MTFunctions
             With dt.Rows(0)
 
                 PbFileData.VoicefileName = Trim(.Item("dffileno"))
-                PbFileData.voiceFileExt = chkNull(Trim(.Item("vffileext")))
+                PbFileData.voiceFileExt = Trim(chkNull(.Item("vffileext")))
                 PbFileData.DocumentFileID = chkNull0(.Item("dfid"))
                 PbFileData.PatientName = Trim(.Item("dfname"))
                 PbFileData.PatientNameold = PbFileData.PatientName
@@ -946,7 +946,7 @@ Module MTFunctions
         Try
 
 
-            Dim strSql As String = "select Top 1 * from phyview02 where phy_id = " & Phy_ID & " and datepart(dy,vf_date) = datepart(dy, '" & Seldate & "') "
+            Dim strSql As String = "select Top 1 * from phyview02 where phy_id = " & Phy_ID & " and datepart(dy,vf_date) = datepart(dy, '" & Seldate & "') and datepart(yy,vf_date) = datepart(yy, '" & Seldate & "') "
 
             GetDataSet(ds, strSql)
 
@@ -1195,7 +1195,7 @@ Module MTFunctions
                     Subject = Subject & " " & strOfficeInfo
                 End If
             ElseIf intmailtype = 3 Then
-                Subject = strPhyFname.Substring(0, 1).ToUpper & strPhyLname.Substring(0, 1).ToUpper & " Reports for " & RepDate & " " & ConvQUOTE("Dr." & strPhyLname)
+                Subject = Left(strPhyFname, 1).ToUpper & Left(strPhyLname, 1).ToUpper & " Reports for " & RepDate & " " & ConvQUOTE("Dr." & strPhyLname)
                 Body = "Please find the attached reports for " & RepDate & " of Dr." & strPhyLname & "." & vbCrLf
                 If strOfficeInfo <> String.Empty Then
                     Subject = Subject & " " & strOfficeInfo
