@@ -224,9 +224,10 @@ Partial Module MTListFunctions
                 End With
             End If
 
-
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "Error: DranoRix® 2.21")
+            Return False
         End Try
     End Function
 
