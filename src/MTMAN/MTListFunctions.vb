@@ -263,11 +263,9 @@ Partial Module MTListFunctions
 
         ' Used a structured for loop due to dynamic binding
         For i As Integer = 0 To cbCombo.Items.Count - 1
-            ' The index is set before the comparison, so every item passed is selected in turn and
-            ' raises SelectedIndexChanged. On a miss the last item stays selected, and an empty
-            ' combo keeps its current selection.
-            cbCombo.SelectedIndex = i
+            ' The index is set only on a match. On a miss the selection is cleared.
             If CType(cbCombo.Items(i), ListString).ID = strID Then
+                cbCombo.SelectedIndex = i
                 found = True
                 Exit For
             End If
@@ -275,6 +273,7 @@ Partial Module MTListFunctions
         If found Then
             Return True
         Else
+            cbCombo.SelectedIndex = -1
             Return False
         End If
 
@@ -295,11 +294,11 @@ Partial Module MTListFunctions
 
         ' Used a structured for loop due to dynamic binding
         For i As Integer = 0 To cbCombo.Items.Count - 1
-            ' Same rule as SetFindItemByCode: each item passed is selected in turn, and on a miss
-            ' the last item stays selected.
-            cbCombo.SelectedIndex = i
+            ' Same rule as SetFindItemByCode: only a match is selected, and a miss clears the
+            ' selection.
             ' The comparison is on ListItem.Value and nothing is trimmed, unlike FindItemByName.
             If CType(cbCombo.Items(i), ListItem).Value = strID Then
+                cbCombo.SelectedIndex = i
                 found = True
                 Exit For
             End If
@@ -307,6 +306,7 @@ Partial Module MTListFunctions
         If found Then
             Return True
         Else
+            cbCombo.SelectedIndex = -1
             Return False
         End If
 
