@@ -302,7 +302,7 @@ Namespace MTMANJSON
 
         Public Overrides Function ReadJson(reader As JsonReader, t As Type, existingValue As Object, serializer As JsonSerializer) As Object
             Dim value = serializer.Deserialize(Of String)(reader)
-            If (value.Length >= 3 AndAlso value.Length <= 0) Then
+            If (value.Length >= 3) Then
                 Return value
             End If
             Throw New Exception("Cannot unmarshal type string")
@@ -310,7 +310,7 @@ Namespace MTMANJSON
 
         Public Overrides Sub WriteJson(writer As JsonWriter, untypedValue As Object, serializer As JsonSerializer)
             Dim value = CType(untypedValue, String)
-            If (value.Length >= 3 AndAlso value.Length <= 0) Then
+            If (value.Length >= 3) Then
                 serializer.Serialize(writer, value)
                 Return
             End If
