@@ -963,8 +963,8 @@ Public Class ClsHL7Msg
         MSH2 = "^~\&"
         MSH3 = "MTMAN"
         MSH4 = "GLOBAL"
-        MSH6 = "TOUCHWORKS"
-        MSH7 = "PRIDETOR"
+        MSH5 = "TOUCHWORKS"
+        MSH6 = "PRIDETOR"
         MSH7 = msgTime
         MSH8 = String.Empty
         MSH9 = msgType
@@ -1072,7 +1072,7 @@ Public Class ClsHL7Msg
             objReader.Close()
             bAns = True
         Catch Ex As Exception
-            MsgBox("te")
+            MsgBox(Ex.Message)
             ErrInfo = Ex.Message
         End Try
         Return bAns
@@ -1113,7 +1113,7 @@ Public Class ClsKeyboardState
     Public Shared Function GetKeyboardState(ByVal key As Keys) As KeyState
         Dim iState As Short = GetKeyState(key)
 
-        If iState = -127 Then
+        If iState < 0 Then
             ' Key is down
             Return KeyState.Down
         Else
