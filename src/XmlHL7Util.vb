@@ -381,6 +381,8 @@ Module XmlHL7Util
         infilesFailedCount = 0
         Dim oErrCount As Integer = 0
 
+        oListOfFiles.Add(getFile())
+
         ' An empty list returns False at once and leaves statusText unchanged.
         If oListOfFiles.Count = 0 Then
             MsgBox("No Files to Process!", MsgBoxStyle.Exclamation, "DranoRix® 2.21")
@@ -430,7 +432,7 @@ Module XmlHL7Util
                     If IsInsideFolder(outfolder2, outFolder & "\OK\") AndAlso _
                        ModDAL01.SaveHL7Info(30, nPatInfo.DICTATION_ID, nPatInfo.AUTHOR_ID, nPatInfo.AUTHOR_CODE, _
                                             nPatInfo.AUTHOR_LAST, nPatInfo.AUTHOR_FIRST, nPatInfo.AUTHOR_MIDDLE, _
-                                            nPatInfo.OUTBOUND_ID, nPatInfo.DISCHARGE_DATETIME, nPatInfo.DICTATION_SIZE, _
+                                            nPatInfo.OUTBOUND_ID, nPatInfo.DICTATION_DATETIME, nPatInfo.DICTATION_SIZE, _
                                             nPatInfo.DOCUMENT_CODE, nPatInfo.DOCUMENT_NAME, nPatInfo.PRIORITY, _
                                             nPatInfo.DESTINATION, nPatInfo.DICTATION_MARKER, _
                                             nPatInfo.INTERNAL_ID, nPatInfo.PATIENT_MRN, nPatInfo.PATIENT_EMRN, _
@@ -488,7 +490,7 @@ Module XmlHL7Util
                             ' Example: PRIORITY 0 and oErrCount 1234 give "N MMdd-234 4 0000
                             ' 0000[OldName" followed by DICTATION_ID, where MMdd is the current
                             ' month and day. There is no padding, so a count of 7 gives "-7".
-                            outWavFileName = sPriority & " " & sDate & "-" & sCount & " " & sLab & " 0000 0000" & "[OldName" & nPatInfo.DICTATION_ID
+                            outWavFileName = sPriority & " " & sDate & "-" & sCount & " " & sLab & " 0000 0000" & "[OldName" & Path.GetFileName(nPatInfo.DICTATION_ID)
 
                             ' The audio file is expected beside the XML with the same base name. A
                             ' failed move only shows a message, and by then the XML may already be
@@ -511,12 +513,16 @@ Module XmlHL7Util
                             Directory.CreateDirectory(errFolder)
                         End If
 
-                        ' These moves are outside any Try. If the .wav is missing, or a file of
-                        ' that name is already in Err, the exception leaves UpLoadHl7Data. The
-                        ' remaining files are then not processed and statusText is not set.
-                        File.Move(outFolder & "\" & outXmlMoveFileName & ".xml", errFolder & outXmlMoveFileName & ".xml")
+                        ' These moves are inside a Try. If the .wav is missing, or a file of
+                        ' that name is already in Err, only a message is shown and the
+                        ' remaining files are still processed.
+                        Try
+                            File.Move(outFolder & "\" & outXmlMoveFileName & ".xml", errFolder & outXmlMoveFileName & ".xml")
 
-                        File.Move(outFolder & "\" & outXmlMoveFileName & ".wav", errFolder & outXmlMoveFileName & ".wav")
+                            File.Move(outFolder & "\" & outXmlMoveFileName & ".wav", errFolder & outXmlMoveFileName & ".wav")
+                        Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Critical, "ERR MOVE ERR:")
+                        End Try
                         infilesFailedCount += 1
 
                     End If
@@ -537,6 +543,7 @@ Module XmlHL7Util
         Next
 
         statusText = "HL7 Upload Status:" & vbNewLine & vbNewLine & "Total Files: " & inFilesCount & vbNewLine & "Success Files: " & inFilesOKCount & vbNewLine & "Failed Files: " & infilesFailedCount
+        Return True
 
     End Function
 
@@ -597,7 +604,7 @@ Module XmlHL7Util
             tmpHl7File.MakePID(String.Empty, Patient_MRN, Patient_last & "^" & Patient_First, Patient_DOB, VisitNumberExt, Patient_SSN)
             tmpHl7File.MakeTXA(Document_Code, DateTime_Service, Dictation_Datetime, Transcribed_Datetime, Author_Code, MTName, Dictation_Marker, Dictation_Marker, Dictation_id)
             tmpHl7File.MakeOBX(String.Empty, RtfFileData)
-            tmpHl7File.CreateHl7File(hl7Filename)
+            Return tmpHl7File.CreateHl7File(hl7Filename)
 
         Catch ex As Exception
             ' Any failure, including a missing RTF file, surfaces only as this message.
