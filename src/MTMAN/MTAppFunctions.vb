@@ -21,8 +21,13 @@ Namespace MTMAN
             End If
 
             PbUserData.Stationname = System.Environment.MachineName.ToString.Trim
-            ResultData = empireServer.GetLogin(UserName, Password, PbUserData.Stationname, lm, 100, 0, 220729)
-            empireServer.close()
+            Try
+                ResultData = empireServer.GetLogin(UserName, Password, PbUserData.Stationname, lm, 100, 0, 220729)
+                empireServer.close()
+            Catch
+                empireServer.Abort()
+                Throw
+            End Try
 
             If ResultData.DataSetName <> "LOGINSUCCESS" OrElse Not UpdateLoginData(ResultData) Then Return False
 
