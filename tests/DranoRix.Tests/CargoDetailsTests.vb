@@ -106,6 +106,8 @@ Public Class CargoDetailsTests
                    Dim f = OpenCargo(igm)
                    FillLine(f, "1", "BLE" & u, "12kg")
                    Assert.Equal("Gross Weight Should be a Valid Weight", Save(f))
+                   FillLine(f, "1", "BLE" & u, ".1234")
+                   Assert.Equal("Gross Weight Should be a Valid Weight", Save(f))
                    FillLine(f, "x", "BLE" & u, "12")
                    Assert.Equal("Line No Should be a Valid Number", Save(f))
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT count(*) FROM CargoDetails WHERE IgmID = @p0", igm)))

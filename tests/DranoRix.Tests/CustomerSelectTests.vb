@@ -39,6 +39,9 @@ Public Class CustomerSelectTests
                    Assert.Equal(1, GridColumn(f, "dgvCustomers", "ctCODE").Where(Function(c) c = code).Count)
                    Assert.Contains("Test Importer Ltd", GridColumn(f, "dgvCustomers", "ctNAME"))
                    Assert.Contains("Dock Road", Ctl(Of TextBox)(f, "txtAddressPreview").Text)
+                   ' A third line over 35 characters folds the address into lines of 35.
+                   Ctl(Of TextBox)(f, "txtAddress3").Text = New String("x"c, 36)
+                   Assert.Contains(vbCrLf & New String("x"c, 12) & vbCrLf, Ctl(Of TextBox)(f, "txtAddressPreview").Text)
                    f.Close()
 
                    ' Opened to modify that code: the fields start from its row.

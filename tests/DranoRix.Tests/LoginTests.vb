@@ -71,6 +71,14 @@ Public Class LoginTests
                    SignIn("client1", "client123", admin:=False)
                    Assert.True(PbisClient)
                    Assert.NotNull(Ui.OpenForm(Of frmMain)())
+                   Ui.CloseAll()
+
+                   ' Staff who are neither managers nor clients have no workspace: the sign-in window stays.
+                   Dim staff = "staff" & Db.Unique()
+                   Db.Scalar("INSERT INTO mtuser (mtusername, mtpassword, fullname, mtcategory) VALUES (@p0, 'staff123', 'Staff', 'MT') RETURNING mtuser_id", staff)
+                   Dim login = SignIn(staff, "staff123")
+                   Assert.True(login.Visible)
+                   Assert.Null(Ui.OpenForm(Of frmMain)())
                End Sub)
     End Sub
 
