@@ -627,12 +627,12 @@ Module CodeFunctions
     End Function
     Public Function StartWithWindows(ByVal StartMenuItem As ToolStripMenuItem) As Boolean
         Try
-            StartMenuItem.Checked = Not (StartMenuItem.Checked) And 1
+            StartMenuItem.Checked = Not StartMenuItem.Checked
             Dim key As Microsoft.Win32.RegistryKey
             key = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
 
             If StartMenuItem.Checked = True Then
-                key.SetValue("DranoRix® 2.21", Application.ExecutablePath.ToString())
+                key.SetValue("DranoRix® 2.21", Application.ExecutablePath)
                 StartWithWindows = True
             Else
                 Try
@@ -664,11 +664,11 @@ Module CodeFunctions
         Try
             Dim MyScreenCap As ClsScreenCap = New ClsScreenCap
             MyScreenCap.CaptureScreenToFile(FileName, Imaging.ImageFormat.Jpeg)
-            MsgBox("The Screen is captured as JPG file and is stored in " + FileName, 64, "Info: DranoRix® 2.21")
+            MsgBox("The Screen is captured as JPG file and is stored in " + FileName, MsgBoxStyle.Information, "Info: DranoRix® 2.21")
             CaptureScreen = True
         Catch ex As Exception
-            MsgBox(ex.Message.ToString())
-            MsgBox("Screen Capture failed!", 64, "Error: DranoRix® 2.21")
+            MsgBox(ex.Message)
+            MsgBox("Screen Capture failed!", MsgBoxStyle.Information, "Error: DranoRix® 2.21")
             CaptureScreen = False
         End Try
     End Function
@@ -731,7 +731,7 @@ Module CodeFunctions
             Dim myWordPs As Process() = Process.GetProcesses
             For MyProc As Integer = 0 To myWordPs.GetUpperBound(0)
                 If myWordPs(MyProc).MainWindowHandle.ToString = MyWord.Hwnd.ToString Then
-                    GetWordID = CInt(myWordPs(MyProc).Id)
+                    GetWordID = myWordPs(MyProc).Id
                     Exit For
                 End If
             Next

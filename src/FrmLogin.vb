@@ -59,7 +59,7 @@ Public Class frmLogin
                 lFrmStatus.Show("Login Success! Please Wait While Loading....")
                 ' The name is saved only after an accepted login, so a failed attempt never
                 ' replaces the remembered user.
-                My.Settings.LastUserName = sUserName.Trim.ToString
+                My.Settings.LastUserName = sUserName.Trim
                 My.Settings.Save()
 
                 ' Managers with Admin checked get the chartering or main workspace depending on
@@ -223,7 +223,7 @@ Public Class frmLogin
         Dim sUserName = txtLoginName.Text.Trim
         Dim sPassword = txtPassword.Text.Trim
 
-        Dim sCompName As String = System.Environment.MachineName.ToString.Trim
+        Dim sCompName As String = System.Environment.MachineName.Trim
 
         If sUserName = "" Or sPassword = "" Then
             lblFailure.Text = "Empty User Name and/or Password."
@@ -274,7 +274,7 @@ Public Class frmLogin
 
             empireServer.close()
             lfrmstatus.Close()
-            If ResultData.DataSetName.ToString = "LOGINSUCCESS" Then
+            If ResultData.DataSetName = "LOGINSUCCESS" Then
                 Return True
             Else
                 Return False

@@ -357,7 +357,7 @@ Public Class ClsData
 				Return False
 			End If
 			If txt.TextLength < ReqLen Then
-				ErrProvider.SetError(txt, FldName & " Should be at least " & CStr(ReqLen.ToString) & " Characters")
+				ErrProvider.SetError(txt, FldName & " Should be at least " & ReqLen.ToString & " Characters")
 				txt.SelectAll()
 				Return False
 			Else
@@ -417,7 +417,7 @@ Public Class ClsData
 				Return False
 			End If
 			If txt.TextLength > ReqLen Then
-				ErrProvider.SetError(txt, FldName & " Should be Max " & CStr(ReqLen.ToString) & " Characters")
+				ErrProvider.SetError(txt, FldName & " Should be Max " & ReqLen.ToString & " Characters")
 				txt.SelectAll()
 				Return False
 			Else

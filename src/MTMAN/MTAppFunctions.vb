@@ -20,7 +20,7 @@ Namespace MTMAN
                 empireServer = New VelmeFen2.PrivaNoServiceSoapClient
             End If
 
-            PbUserData.Stationname = System.Environment.MachineName.ToString.Trim
+            PbUserData.Stationname = System.Environment.MachineName.Trim
             Try
                 ResultData = empireServer.GetLogin(UserName, Password, PbUserData.Stationname, lm, 100, 0, 220729)
                 empireServer.close()

@@ -1572,7 +1572,7 @@ Module MTFunctions
     End Function
     Function GetErrDetails(ByVal ex As Exception) As String
         Try
-            Return vbCrLf & vbCrLf & "Error Details:" & vbCrLf & ex.Message & vbCrLf & "More Detail: " + ex.GetBaseException.Message.ToString
+            Return vbCrLf & vbCrLf & "Error Details:" & vbCrLf & ex.Message & vbCrLf & "More Detail: " + ex.GetBaseException.Message
 
         Catch
 
