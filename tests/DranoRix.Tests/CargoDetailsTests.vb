@@ -1,5 +1,5 @@
 ''' <summary>
-''' J15: the cargo lines of an IGM through frmcargoDetails.
+''' The cargo lines of an IGM through frmcargoDetails.
 ''' </summary>
 Public Class CargoDetailsTests
 
@@ -43,7 +43,7 @@ Public Class CargoDetailsTests
     End Function
 
     <Fact>
-    Public Sub J15_AddTwoLines_ModifyOne_ListedOnlyUnderThatIgm()
+    Public Sub AddTwoLines_ModifyOne_ListedOnlyUnderThatIgm()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim other = NewIgm()
@@ -84,7 +84,7 @@ Public Class CargoDetailsTests
     End Sub
 
     <Fact>
-    Public Sub J15_UsedLineNo_GivesCargoExists()
+    Public Sub UsedLineNo_GivesCargoExists()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()
@@ -98,7 +98,7 @@ Public Class CargoDetailsTests
     End Sub
 
     <Fact>
-    Public Sub J15_WeightNotANumber_IsRefused()
+    Public Sub WeightNotANumber_IsRefused()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()

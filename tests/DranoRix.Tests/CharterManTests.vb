@@ -1,5 +1,5 @@
 ''' <summary>
-''' CharterMan (frmctVessel): J7 loading positions, J8 adding, editing and saving them, J9 Find / Reset,
+''' CharterMan (frmctVessel): loading positions, adding, editing and saving them, Find / Reset,
 ''' and the rules the saves rest on.
 ''' </summary>
 Public Class CharterManTests
@@ -66,7 +66,7 @@ Public Class CharterManTests
     End Function
 
     <Fact>
-    Public Sub J7_LoadByMailDateAndOpenDate_TodayWeekMonthRange_MinusPlus()
+    Public Sub LoadByMailDateAndOpenDate_TodayWeekMonthRange_MinusPlus()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim A = "A" & u, B = "B" & u, C = "C" & u
@@ -124,7 +124,7 @@ Public Class CharterManTests
     End Sub
 
     <Fact>
-    Public Sub J8_AddWithDefaultsSuggestionsAndAutoFill_Edit_Delete_SaveAndReload()
+    Public Sub AddWithDefaultsSuggestionsAndAutoFill_Edit_Delete_SaveAndReload()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim Known = "K" & u, Edited = "E" & u, Gone = "G" & u, Fresh = "N" & u
@@ -180,7 +180,7 @@ Public Class CharterManTests
     End Sub
 
     <Fact>
-    Public Sub J9_FindByPortCountryRegionCapacity_Reset_SaveWhatWasFound()
+    Public Sub FindByPortCountryRegionCapacity_Reset_SaveWhatWasFound()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim P = "P" & u, Q = "Q" & u, S = "S" & u

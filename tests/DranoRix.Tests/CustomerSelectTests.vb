@@ -1,5 +1,5 @@
 ''' <summary>
-''' J11 customers by type (frmCustomer) and J13 the code/port picker (frmSelect), through the forms.
+''' Customers by type (frmCustomer) and the code/port picker (frmSelect), through the forms.
 ''' </summary>
 Public Class CustomerSelectTests
 
@@ -21,7 +21,7 @@ Public Class CustomerSelectTests
     End Function
 
     <Fact>
-    Public Sub J11_AddModify_ListedUnderItsTypeOnly()
+    Public Sub AddModify_ListedUnderItsTypeOnly()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim code = "IM" & Unique()
@@ -56,7 +56,7 @@ Public Class CustomerSelectTests
     End Sub
 
     <Fact>
-    Public Sub J11_RefusedFieldsStopTheSave()
+    Public Sub RefusedFieldsStopTheSave()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim code = "NP" & Unique()
@@ -90,7 +90,7 @@ Public Class CustomerSelectTests
     End Function
 
     <Fact>
-    Public Sub J13_SearchAndPick_PortThenCode_CancelGivesEmpty()
+    Public Sub SearchAndPick_PortThenCode_CancelGivesEmpty()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim shown As List(Of String) = Nothing

@@ -3,7 +3,7 @@ Imports System.IO.Compression
 Imports System.Xml.Linq
 
 ''' <summary>
-''' J14 (IGM master), the IGM flat file, J17 (Form 3 and the IGM check list), J18 (Export to Excel).
+''' The IGM master, the IGM flat file, Form 3 and the IGM check list, and Export to Excel.
 ''' </summary>
 Public Class IgmMasterTests
     Private ReadOnly GS As String = Chr(29)
@@ -95,7 +95,7 @@ Public Class IgmMasterTests
     End Function
 
     <Fact>
-    Public Sub J14_AddModify_ListedUnderItsAgentPortOnly()
+    Public Sub AddModify_ListedUnderItsAgentPortOnly()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()
@@ -200,7 +200,7 @@ Public Class IgmMasterTests
     End Function
 
     <Fact>
-    Public Sub J17_Form3AndCheckList_ShowTheIgmAndItsLines()
+    Public Sub Form3AndCheckList_ShowTheIgmAndItsLines()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()
@@ -234,7 +234,7 @@ Public Class IgmMasterTests
     End Sub
 
     <Fact>
-    Public Sub J18_ExportToExcel_WorkbookHoldsTheGridCells()
+    Public Sub ExportToExcel_WorkbookHoldsTheGridCells()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()

@@ -2,7 +2,7 @@ Imports System.IO
 Imports DranoRix.MTMANJSON
 
 ''' <summary>
-''' J16: the voyage master for the JSON filing through frmjsonMaster.
+''' The voyage master for the JSON filing through frmjsonMaster.
 ''' </summary>
 Public Class JsonMasterTests
 
@@ -48,7 +48,7 @@ Public Class JsonMasterTests
     End Sub
 
     <Fact>
-    Public Sub J16_SaveVoyage_WriteJson_ReadsBack()
+    Public Sub SaveVoyage_WriteJson_ReadsBack()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim f = OpenJson(emConstants.ModeAdd)
@@ -91,7 +91,7 @@ Public Class JsonMasterTests
     End Sub
 
     <Fact>
-    Public Sub J16_NoAgentPortOrAValueOutsideItsConverter_IsRefused()
+    Public Sub NoAgentPortOrAValueOutsideItsConverter_IsRefused()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim f = OpenJson(emConstants.ModeAdd)
@@ -121,7 +121,7 @@ Public Class JsonMasterTests
     End Sub
 
     <Fact>
-    Public Sub J16_VoyageWithoutIgmDate_FilesNoDateOfTheVoyageShownBefore()
+    Public Sub VoyageWithoutIgmDate_FilesNoDateOfTheVoyageShownBefore()
         Ui.Run(Sub()
                    Dim u = Db.Unique(), Other = CStr(CInt(u) + 1)
                    Dim f = OpenJson(emConstants.ModeAdd)
@@ -147,7 +147,7 @@ Public Class JsonMasterTests
     End Sub
 
     <Fact>
-    Public Sub J16_ModeDecidesTheStartingFields_FlagsReadAsTheIgmMasterSavesThem()
+    Public Sub ModeDecidesTheStartingFields_FlagsReadAsTheIgmMasterSavesThem()
         Ui.Run(Sub()
                    Dim u = Db.Unique()
                    Dim f = OpenJson(emConstants.ModeAdd)

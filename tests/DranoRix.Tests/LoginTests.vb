@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The start, signing in and out through the sign-in window (J1–J4, J6).
+''' The start, signing in and out through the sign-in window.
 ''' </summary>
 Public Class LoginTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J12: the vessel register through frmVessel.
+''' The vessel register through frmVessel.
 ''' </summary>
 Public Class VesselTests
 
@@ -38,7 +38,7 @@ Public Class VesselTests
     End Function
 
     <Fact>
-    Public Sub J12_AddVessel_ModifyIt_ListedWithNewValues()
+    Public Sub AddVessel_ModifyIt_ListedWithNewValues()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()
@@ -82,7 +82,7 @@ Public Class VesselTests
     End Sub
 
     <Fact>
-    Public Sub J12_SameIMOCode_GivesAlreadyExists()
+    Public Sub SameIMOCode_GivesAlreadyExists()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()
@@ -97,7 +97,7 @@ Public Class VesselTests
     End Sub
 
     <Fact>
-    Public Sub J12_RefusedFields_StopTheSave()
+    Public Sub RefusedFields_StopTheSave()
         Ui.Run(Sub()
                    Db.SignIn("agent1", "agent123")
                    Dim u = Db.Unique()

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The workspace's menus (J10), About and screen capture (J19), and what the lists rest on: the
+''' The workspace's menus, About and screen capture, and what the lists rest on: the
 ''' branch list through FillList, the offline port list and the typed data set of Form 3.
 ''' </summary>
 Public Class WorkspaceTests
