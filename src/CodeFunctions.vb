@@ -157,7 +157,7 @@ Module CodeFunctions
             End If
         End Try
     End Function
-    Public Function GetDataReader(ByVal DataReader As DataTable, ByVal query As String) As Boolean
+    Public Function GetDataReader(ByVal ResultTable As DataTable, ByVal query As String) As Boolean
         Dim frmStatus As frmStatus = New frmStatus
         frmStatus.Show("Connecting to Central Server...")
         Dim conn As SqlClient.SqlConnection = New SqlClient.SqlConnection(CodeConstants.PbConnectionString)
@@ -165,7 +165,7 @@ Module CodeFunctions
         Try
             conn.Open()
             Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
-            DataReader.Load(reader)
+            ResultTable.Load(reader)
             reader.Close()
             GetDataReader = True
         Catch ex As Exception
