@@ -436,7 +436,7 @@ Partial Friend Module MTListFunctions
         styGridTable.GridColumnStyles.AddRange _
                     (New DataGridColumnStyle() {tColumnFName, tColumnLName, tColumn1, tColumnDesn, tColumnDept, tColumnPlace, _
                                                 tColumn2, tColumn3, tColumnZip, tColumn4, tColumnPhone, _
-                                                tColumnFax, tColumnPhone, tColumnFax, tColumnCName, tColumnPhyID})
+                                                tColumnFax, tColumnCName, tColumnPhyID})
 
         ' The style is added last, after all its column styles are in place, so the grid takes up
         ' the complete layout at once.
