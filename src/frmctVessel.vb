@@ -217,8 +217,8 @@ Public Class frmctVessel
     End Function
 
     ''' <summary>
-    ''' On any failure the message is shown and a DataSet named EMPTY with no tables is returned,
-    ''' instead of the exception propagating.
+    ''' On any failure the message is shown and a DataSet named EMPTY with one empty table is
+    ''' returned, instead of the exception propagating.
     ''' </summary>
     Public Function GetDataSet(ByVal sqlstr As String, Optional ByVal tablename As String = "Table1") As DataSet
         Dim adapter As SqlDataAdapter
@@ -231,7 +231,9 @@ Public Class frmctVessel
             Return ds
         Catch ex As Exception
             MsgBox(ex.Message)
-            Return New DataSet("EMPTY")
+            ds = New DataSet("EMPTY")
+            ds.Tables.Add(tablename)
+            Return ds
         End Try
     End Function
 
@@ -246,7 +248,9 @@ Public Class frmctVessel
             Return ds
         Catch ex As Exception
             MsgBox(ex.Message)
-            Return New DataSet("EMPTY")
+            ds = New DataSet("EMPTY")
+            ds.Tables.Add(tablename)
+            Return ds
         End Try
     End Function
 
@@ -794,13 +798,15 @@ Public Class frmctVessel
 
     ''' <summary>
     ''' Suggests earlier values for a row only while its ct_VslID reads as 0, so saved rows are
-    ''' never overwritten. It goes by the header text of the current cell. Renaming the "Vessel
-    ''' Name", "Open Port" or "Contact" headers in setColumns silently turns these lookups off.
+    ''' never overwritten, and only when the cell's text was changed, so passing through it again
+    ''' keeps what was edited since. It goes by the header text of the current cell. Renaming the
+    ''' "Vessel Name", "Open Port" or "Contact" headers in setColumns silently turns these lookups off.
     ''' </summary>
     Private Sub dgvVesselEntry_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles dgvVesselEntry.CellValidating
         Dim newstr As String = e.FormattedValue.ToString()
         Dim RowIndex As Integer = e.RowIndex
         Dim VslID As Integer = chkNull0(dgvVesselEntry.Rows.Item(RowIndex).Cells("ct_VslID").Value)
+        If newstr = CStr(dgvVesselEntry.Rows.Item(RowIndex).Cells(e.ColumnIndex).FormattedValue) Then Exit Sub
 
 
         ' Only this handler checks the header text "Vessel Name". It copies all the detail columns

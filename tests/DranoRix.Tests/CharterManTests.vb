@@ -148,6 +148,10 @@ Public Class CharterManTests
                    Assert.Equal(12000, CInt(r.Cells("ct_VslCapacity").Value))
                    Assert.Equal("Kim" & u, r.Cells("ct_Vslcontact").Value)
                    Assert.Equal(D.AddDays(-25), CDate(r.Cells("ct_VslOpenDate").Value))
+                   ' Passing through the name again without changing it keeps what was edited since.
+                   Type(f, r, "ct_VslRegion", "Edited " & u)
+                   Type(f, r, "ct_VslName", Known)
+                   Assert.Equal("Edited " & u, r.Cells("ct_VslRegion").Value)
 
                    ' A new vessel: a known port brings its region and country, a known contact the company and e-mail.
                    Dim n = NewRow(f)
@@ -176,6 +180,15 @@ Public Class CharterManTests
                    Assert.Equal(3, CInt(Row(f, Fresh).Cells("ct_VslOpenDatePlus").Value))
                    Assert.Equal(True, Db.Scalar("SELECT ct_vsldeleted FROM cm_vsldetails WHERE ct_vslname = @p0", Gone))
                    Assert.Equal("Nothing Changed", Save(f))
+
+                   ' With the database out of reach the error is shown and the editor opens with no suggestions.
+                   PbConnectionString = PbConnectionString.Replace("charter123", "wrong")
+                   Dim g = f.dgvVesselEntry
+                   Assert.Single(Ui.Messages(Sub()
+                                                 g.CurrentCell = Row(f, Fresh).Cells("ct_VslName")
+                                                 g.BeginEdit(True)
+                                             End Sub))
+                   Assert.Empty(CType(g.EditingControl, TextBox).AutoCompleteCustomSource)
                End Sub)
     End Sub
 
